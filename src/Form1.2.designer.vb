@@ -1,0 +1,53 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CollapseCharacterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExpandCharacterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ContextMenuStrip2 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents CollapseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExpandToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExpandAllCharacterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExpandAllToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CharLabel As System.Windows.Forms.Label
+    Friend WithEvents Marker As System.Windows.Forms.PictureBox
+    Friend WithEvents BankLabel As System.Windows.Forms.Label
+    Friend WithEvents SBankLabel As System.Windows.Forms.Label
+    Friend WithEvents VaultLabel As System.Windows.Forms.Label
+    Friend WithEvents ContextMenuStrip3 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents EQ2WikiaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZamToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LootDBToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LinkLabel As System.Windows.Forms.Label
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ClipboardLinkToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents TextSearchText As System.Windows.Forms.TextBox
+    Friend WithEvents TextSearchButton As System.Windows.Forms.Button
+    Friend WithEvents TextClearSearch As System.Windows.Forms.Button
+    Friend WithEvents TextSettingsButton As System.Windows.Forms.Button
+    Friend WithEvents TextExportButton As System.Windows.Forms.Button
+    Friend WithEvents TextHelpBtn As System.Windows.Forms.Button
+    Friend WithEvents TreeView2 As System.Windows.Forms.TreeView
+    Friend WithEvents ChatLogProgressBar1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents TextSearchStatus As System.Windows.Forms.Label
+    Friend WithEvents TextStatusBar As System.Windows.Forms.Label
+    Friend WithEvents Seek As System.Windows.Forms.Button
+    Friend WithEvents Prev As System.Windows.Forms.Button
+    Friend WithEvents TreeView3 As System.Windows.Forms.TreeView
+    Friend WithEvents TextResultsOnly As System.Windows.Forms.CheckBox
+    Friend WithEvents TreeView4 As System.Windows.Forms.TreeView
+    Friend WithEvents Show02 As System.Windows.Forms.Label
+    Friend WithEvents Show03 As System.Windows.Forms.Label
+    Friend WithEvents Show04 As System.Windows.Forms.Label
+    Friend WithEvents Show01 As System.Windows.Forms.Label
+    Friend WithEvents Marker2 As System.Windows.Forms.PictureBox
+    Friend WithEvents Show00 As System.Windows.Forms.Label
+    Friend WithEvents pic_Inventory As System.Windows.Forms.PictureBox
+    Friend WithEvents ResultsOnly As System.Windows.Forms.CheckBox
+    Friend WithEvents avatar_svr As System.Windows.Forms.Label
+    Friend WithEvents avatar_char As System.Windows.Forms.Label
+    Friend WithEvents Show0000 As System.Windows.Forms.PictureBox
+End Class

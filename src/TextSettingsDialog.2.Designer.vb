@@ -1,0 +1,53 @@
+Partial Class TextSettingsDialog
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cBtn_Key3 As System.Windows.Forms.Button
+    Friend WithEvents cBtn_Key2 As System.Windows.Forms.Button
+    Friend WithEvents cBtn_Key1 As System.Windows.Forms.Button
+    Friend WithEvents cBtn_Banking As System.Windows.Forms.Button
+    Friend WithEvents cBtn_Loot As System.Windows.Forms.Button
+    Friend WithEvents cBtn_Random As System.Windows.Forms.Button
+    Friend WithEvents cBtn2_Background As System.Windows.Forms.Button
+    Friend WithEvents BkgLabel As System.Windows.Forms.Label
+    Friend WithEvents FontDialog1 As System.Windows.Forms.FontDialog
+    Friend WithEvents FontSample As System.Windows.Forms.Label
+    Friend WithEvents FontButton As System.Windows.Forms.Button
+    Friend WithEvents MorningButton As System.Windows.Forms.Button
+    Friend WithEvents NightButton As System.Windows.Forms.Button
+    Friend WithEvents cBtn2_Hilite As System.Windows.Forms.Button
+    Friend WithEvents HiliteLabel As System.Windows.Forms.Label
+    Friend WithEvents SelectLogLabel As System.Windows.Forms.Label
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents cBtn_Broker As System.Windows.Forms.Button
+    Friend WithEvents ckBroker As System.Windows.Forms.CheckBox
+    Friend WithEvents cBtn_Vendor As System.Windows.Forms.Button
+    Friend WithEvents ckVendor As System.Windows.Forms.CheckBox
+    Friend WithEvents cBtn_Harvest As System.Windows.Forms.Button
+    Friend WithEvents ckHarvest As System.Windows.Forms.CheckBox
+    Friend WithEvents cBtn_Skillup As System.Windows.Forms.Button
+    Friend WithEvents ckSkillup As System.Windows.Forms.CheckBox
+    Friend WithEvents cBtn_Login As System.Windows.Forms.Button
+    Friend WithEvents ckLogin As System.Windows.Forms.CheckBox
+    Friend WithEvents cBtn_Zoning As System.Windows.Forms.Button
+    Friend WithEvents ckZoning As System.Windows.Forms.CheckBox
+    Friend WithEvents AllLines As System.Windows.Forms.CheckBox
+    Friend WithEvents TextCharacterLabel As System.Windows.Forms.Label
+    Friend WithEvents cBtn_Disco As System.Windows.Forms.Button
+    Friend WithEvents ckDisco As System.Windows.Forms.CheckBox
+    Friend WithEvents cBtn_OfficerFromYou As System.Windows.Forms.Button
+    Friend WithEvents ckOfficerFromYou As System.Windows.Forms.CheckBox
+    Friend WithEvents cBtn_Officer As System.Windows.Forms.Button
+    Friend WithEvents ckOfficer As System.Windows.Forms.CheckBox
+    Friend WithEvents TotalLineCount As System.Windows.Forms.Label
+    Friend WithEvents cBtn_Achieve As System.Windows.Forms.Button
+    Friend WithEvents ckAchieve As System.Windows.Forms.CheckBox
+    Friend WithEvents cBtn_GroupChatFromYou As System.Windows.Forms.Button
+    Friend WithEvents ckGroupChatFromYou As System.Windows.Forms.CheckBox
+    Friend WithEvents cBtn_GroupChat As System.Windows.Forms.Button
+    Friend WithEvents ckGroupChat As System.Windows.Forms.CheckBox
+    Friend WithEvents cBtn_Collect As System.Windows.Forms.Button
+    Friend WithEvents ckCollect As System.Windows.Forms.CheckBox
+    Friend WithEvents cBtn_ChannelFromYou As System.Windows.Forms.Button
+    Friend WithEvents ckChannelFromYou As System.Windows.Forms.CheckBox
+    Friend WithEvents cBtn_Channel As System.Windows.Forms.Button
+End Class

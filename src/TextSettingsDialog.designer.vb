@@ -1,0 +1,55 @@
+Partial Class TextSettingsDialog
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents OK_Button As System.Windows.Forms.Button
+    Friend WithEvents Cancel_Button As System.Windows.Forms.Button
+    Friend WithEvents ckRandom As System.Windows.Forms.CheckBox
+    Friend WithEvents ckRaidChatFromYou As System.Windows.Forms.CheckBox
+    Friend WithEvents ckRaidChat As System.Windows.Forms.CheckBox
+    Friend WithEvents ckGuildChatFromYou As System.Windows.Forms.CheckBox
+    Friend WithEvents ckGuildChat As System.Windows.Forms.CheckBox
+    Friend WithEvents ckTellsFromYou As System.Windows.Forms.CheckBox
+    Friend WithEvents ckTells As System.Windows.Forms.CheckBox
+    Friend WithEvents AllDates As System.Windows.Forms.CheckBox
+    Friend WithEvents ToDateLabel As System.Windows.Forms.Label
+    Friend WithEvents FromDateLabel As System.Windows.Forms.Label
+    Friend WithEvents DateTimePicker2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DateTimePicker1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents ckSayFromYou As System.Windows.Forms.CheckBox
+    Friend WithEvents ckSay As System.Windows.Forms.CheckBox
+    Friend WithEvents ckDateStamp As System.Windows.Forms.CheckBox
+    Friend WithEvents ckDateString As System.Windows.Forms.CheckBox
+    Friend WithEvents LogPathBrowseButton As System.Windows.Forms.Button
+    Friend WithEvents LogPathLabel As System.Windows.Forms.TextBox
+    Friend WithEvents ChatLogLabel As System.Windows.Forms.Label
+    Friend WithEvents LoadLogBtn As System.Windows.Forms.Button
+    Friend WithEvents TextLogLabel As System.Windows.Forms.TextBox
+    Friend WithEvents Date1Label As System.Windows.Forms.Label
+    Friend WithEvents Date2Label As System.Windows.Forms.Label
+    Friend WithEvents ckLoot As System.Windows.Forms.CheckBox
+    Friend WithEvents ckShoutFromYou As System.Windows.Forms.CheckBox
+    Friend WithEvents ckShout As System.Windows.Forms.CheckBox
+    Friend WithEvents ckOOC As System.Windows.Forms.CheckBox
+    Friend WithEvents ckOOCFromYou As System.Windows.Forms.CheckBox
+    Friend WithEvents ckBanking As System.Windows.Forms.CheckBox
+    Friend WithEvents ckKey1 As System.Windows.Forms.CheckBox
+    Friend WithEvents ckKey2 As System.Windows.Forms.CheckBox
+    Friend WithEvents ckKey3 As System.Windows.Forms.CheckBox
+    Friend WithEvents ckKeyWord1 As System.Windows.Forms.TextBox
+    Friend WithEvents ckKeyWord2 As System.Windows.Forms.TextBox
+    Friend WithEvents ckKeyWord3 As System.Windows.Forms.TextBox
+    Friend WithEvents ColorDialog1 As System.Windows.Forms.ColorDialog
+    Friend WithEvents cBtn_SayFromYou As System.Windows.Forms.Button
+    Friend WithEvents cBtn_TellsFromYou As System.Windows.Forms.Button
+    Friend WithEvents cBtn_RaidChatFromYou As System.Windows.Forms.Button
+    Friend WithEvents cBtn_GuildChatFromYou As System.Windows.Forms.Button
+    Friend WithEvents cBtn_OOCFromYou As System.Windows.Forms.Button
+    Friend WithEvents cBtn_ShoutFromYou As System.Windows.Forms.Button
+    Friend WithEvents cBtn_Shout As System.Windows.Forms.Button
+    Friend WithEvents cBtn_OOC As System.Windows.Forms.Button
+    Friend WithEvents cBtn_GuildChat As System.Windows.Forms.Button
+    Friend WithEvents cBtn_RaidChat As System.Windows.Forms.Button
+    Friend WithEvents cBtn_Tells As System.Windows.Forms.Button
+    Friend WithEvents cBtn_Say As System.Windows.Forms.Button
+End Class

@@ -210,6 +210,14 @@ Partial Public Class Form1
         Next
     End Sub
 
+    Private Sub TreeView1_AfterCollapse(ByVal sender As Object, ByVal e As TreeViewEventArgs)
+        Check_Expanded()
+    End Sub
+
+    Private Sub TreeView1_AfterExpand(ByVal sender As Object, ByVal e As TreeViewEventArgs)
+        Check_Expanded()
+    End Sub
+
     ''' <summary>
     ''' Returns -1 when no character's name matches CharLabel; callers act only on an index of 0 or
     ''' more.

@@ -3,17 +3,6 @@ Option Explicit On
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-#Region " Global constants, variables "
-
-    Private Const InvenSlots As String = "0:Head:Shoulder:Chest:Forearms:Hands:Legs:Feet:Food:Drink:Primary:" & _
-                                         "Secondary:Ranged:Ammo:Waist:Wrist1:Wrist2:Finger1:Finger2:Neck:Ear1:" & _
-                                         "Ear2:Charm1:Charm2:Back:" & _
-                                         "Appearance Head:Appearance Shoulder:Appearance Chest:Appearance Forearms:" & _
-                                         "Appearance Hands:Appearance Legs:Appearance Feet:Appearance Primary:Appearance Secondary:" & _
-                                         "Appearance Ranged:Appearance Back"
-
-#End Region
-
     ''' <summary>
     ''' Perform search after pressing Enter in the search text box.
     ''' </summary>

@@ -390,6 +390,25 @@ Partial Public Class Form1
         TextStatusBar.Text = "Log:  " & TextSettingsDialog.TextCharacterLabel.Text & ".  " & LineText & " lines parsed out of " & strLineCount & " total lines in " & ElapsedText & LastLine
     End Sub
 
+    ''' <summary>
+    ''' The text a parsed line shows: the leading "(1234567890)" stamp and the "[Sun Jan 05
+    ''' 12:34:56 2014] " date string stay only while their boxes are ticked.
+    ''' </summary>
+    Public Function Process_Line(ByVal line As String) As String
+        Dim m As Match = Regex.Match(line, "^(\(\d*\))?(\[[^\]]*\] ?)?(.*)")
+        Process_Line = m.Groups(3).Value
+        If TextSettingsDialog.ckDateString.Checked Then Process_Line = m.Groups(2).Value & Process_Line
+        If TextSettingsDialog.ckDateStamp.Checked Then Process_Line = m.Groups(1).Value & Process_Line
+    End Function
+
+    ''' <summary>
+    ''' Adds a parsed line in its colour, unless the ticked "Not" keyword appears in it.
+    ''' </summary>
+    Private Sub Add_Node(ByVal text As String, ByVal colour As Color)
+        If TextSettingsDialog.ckKey0.Checked And s_KeyWord0 <> "" And InStr(LCase(text), s_KeyWord0) <> 0 Then Exit Sub
+        TreeView2.Nodes.Add(text).ForeColor = colour
+    End Sub
+
 #End Region
 
 End Class

@@ -1,0 +1,3 @@
+Public Class AutoLoadDialog
+
+End Class

@@ -1,0 +1,3 @@
+Public Class OKDialog
+
+End Class

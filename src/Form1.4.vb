@@ -249,15 +249,15 @@ Partial Public Class Form1
     ''' </summary>
     Sub Display_PaperDoll()
         If My.Settings.PaperDolls Then
-            Dim s As String = FileIO.FileSystem.GetParentPath(LogPath) + "\screenshots"
+            Dim s As String = FileIO.FileSystem.CombinePath(FileIO.FileSystem.GetParentPath(LogPath), "screenshots")
             ' When the folder is missing, the method returns without touching PaperDoll, so the
             ' previous picture and visibility stay.
             If Not FileIO.FileSystem.DirectoryExists(s) Then
                 Exit Sub
             End If
 
-            Dim pngfile As String = s + "\paperdoll_" + LCase(avatar_char.Text) + ".png"
-            Dim jpgfile As String = s + "\paperdoll_" + LCase(avatar_char.Text) + ".jpg"
+            Dim pngfile As String = FileIO.FileSystem.CombinePath(s, "paperdoll_" + LCase(avatar_char.Text) + ".png")
+            Dim jpgfile As String = FileIO.FileSystem.CombinePath(s, "paperdoll_" + LCase(avatar_char.Text) + ".jpg")
 
             If FileIO.FileSystem.FileExists(pngfile) Then
                 PaperDoll.ImageLocation = pngfile

@@ -70,8 +70,7 @@ Partial Public Class Form1
     End Sub
     Public Function Enum_DiskChars() As FileInfo()
 
-        Dim d As New DirectoryInfo("C:\")
-        Dim Files() As FileInfo = d.GetFiles("")
+        Dim Files() As FileInfo = {}
         Dim d2 As DirectoryInfo
         Dim s As String
         Dim s2 As String = ""
@@ -82,15 +81,14 @@ Partial Public Class Form1
             Dim myFiles() As FileInfo
             s = ""
             For i = 0 To UBound(Dirs)
-                'names of chardirs(Dirs(i).ToString) holds FULL path with name at end
-                'names of given dir to gather from(Dirs(i).ToString.GetFiles) returns just filename
-                strFilterPath = Dirs(i).ToString + "\*EQ2INV_*"
+                'Name is the bare folder or file name on every runtime, where ToString may be the full path
+                strFilterPath = Dirs(i).Name + "\*EQ2INV_*"
                 myFiles = d2.GetFiles(strFilterPath)
                 For i2 = 0 To UBound(myFiles)
-                    s = myFiles(i2).ToString
+                    s = myFiles(i2).Name
                     s = Replace(s, "EQ2INV_", "")
                     s = Replace(s, ".txt", "")
-                    s2 = s2 + Dirs(i).ToString + ":" + s + "|"
+                    s2 = s2 + Dirs(i).Name + ":" + s + "|"
                 Next
             Next
 

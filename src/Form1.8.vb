@@ -341,6 +341,12 @@ Partial Public Class Form1
         My.Settings.Save()
     End Sub
 
+    Private Sub TabControl1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles TabControl1.Click
+        ' Form1_Load opens the tab stored here.
+        My.Settings.CurTab = TabControl1.SelectedIndex
+        My.Settings.Save()
+    End Sub
+
     '''<summary>
     '''Show a tooltip for the main buttons
     '''</summary>

@@ -1048,6 +1048,7 @@ Partial Class Form1
         Me.PaperDoll.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
         Me.PaperDoll.TabIndex = _Death3
         Me.PaperDoll.TabStop = False
+        Me.PaperDoll.WaitOnLoad = True
         Me.PaperDoll.Visible = False
         '
         'ResultsOnly

@@ -193,11 +193,11 @@ Partial Class TextSettingsDialog
         '
         Me.SelectLogLabel.AutoSize = True
         Me.SelectLogLabel.ForeColor = System.Drawing.Color.DarkRed
-        Me.SelectLogLabel.Location = New System.Drawing.Point(552, 15)
+        Me.SelectLogLabel.Location = New System.Drawing.Point(75, 40)
         Me.SelectLogLabel.Name = "SelectLogLabel"
         Me.SelectLogLabel.Size = New System.Drawing.Size(80, 13)
         Me.SelectLogLabel.TabIndex = 4
-        Me.SelectLogLabel.Text = "<-- Select a chat log"
+        Me.SelectLogLabel.Text = "Select a chat log to read."
         '
         'TextCharacterLabel
         '

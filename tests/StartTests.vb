@@ -8,6 +8,7 @@ Public Class StartTests
                 Settings.LogPath = logs
                 Settings.AutoLoadList = "Antonia:Bob"
                 PelleNo.SettingsDialog.WarnMe = False
+                Forms.Form1.Clear_TreeView()
                 Using f As New PelleNo.Form1
                     f.Show()
                     Assert.Equal("Antonia:Bob [Sun Jan 05 12:34:56 2014]", f.TreeView1.Nodes(0).Text)

@@ -1,5 +1,8 @@
 Imports System.Collections.Concurrent
+Imports System.Reflection
 Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
 ''' The program runs on one UI thread, where its default form instances live; every test step runs
@@ -50,21 +53,80 @@ Friend Module UI
     End Property
 
     ''' <summary>
-    ''' Answers the next showing of a modal dialog as a user would, and returns the text it showed.
+    ''' Answers the next showing of a modal dialog as a user would, after an optional look or
+    ''' click inside it, and returns the text it showed.
     ''' </summary>
-    Public Function Answer(ByVal dialog As Form, ByVal reply As DialogResult, ByVal act As Action) As String
+    Public Function Answer(ByVal dialog As Form, ByVal reply As DialogResult, ByVal act As Action, Optional ByVal inside As Action = Nothing) As String
         Dim shown As String = Nothing
         Dim h As EventHandler = Sub(s, e)
+                                    If shown IsNot Nothing OrElse Not dialog.Visible Then Return
                                     shown = If(dialog.Controls.Find("Label1", True).FirstOrDefault()?.Text, dialog.Text)
-                                    dialog.DialogResult = reply
+                                    If inside IsNot Nothing Then inside()
+                                    If dialog.Visible Then dialog.DialogResult = reply
                                 End Sub
-        AddHandler dialog.Shown, h
+        AddHandler Application.Idle, h
         Try
             act()
         Finally
-            RemoveHandler dialog.Shown, h
+            RemoveHandler Application.Idle, h
         End Try
         Return shown
+    End Function
+
+    ''' <summary>
+    ''' Opens the inventory settings dialog from the main window and works inside it.
+    ''' </summary>
+    Public Sub InSettings(ByVal f As PelleNo.Form1, ByVal inside As Action)
+        Answer(Forms.SettingsDialog, DialogResult.OK, Sub() f.SettingsButton.PerformClick(), inside)
+    End Sub
+
+    ''' <summary>
+    ''' Picks a file or folder in the open, save or folder dialog that act shows, or cancels it
+    ''' for "", through the controls of Mono's dialog window.
+    ''' </summary>
+    Public Sub Choose(ByVal dialog As CommonDialog, ByVal pick As String, ByVal act As Action)
+        Dim t As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               t.Stop()
+                               Dim all As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+                               Dim field As Func(Of String, Object) = Function(n) If(GetType(FileDialog).GetField(n, all), dialog.GetType().GetField(n, all)).GetValue(dialog)
+                               If TypeOf dialog Is FolderBrowserDialog And pick <> "" Then
+                                   CType(dialog, FolderBrowserDialog).SelectedPath = pick
+                                   CType(field("okButton"), Button).PerformClick()
+                               ElseIf pick <> "" Then
+                                   CType(field("fileNameComboBox"), ComboBox).Text = pick
+                                   CType(field("openSaveButton"), Button).PerformClick()
+                               Else
+                                   CType(field("cancelButton"), Button).PerformClick()
+                               End If
+                           End Sub
+        t.Start()
+        act()
+        t.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Raises a control's event the way a click or a move by the user raises it.
+    ''' </summary>
+    Public Sub Raise(ByVal target As Object, ByVal onEvent As String, ByVal args As EventArgs)
+        target.GetType().GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, New Object() {args})
+    End Sub
+
+    ''' <summary>
+    ''' The program's main window, started once as the program starts it, with these characters
+    ''' loaded from logs as the settings dialog's "Load Checked" loads them.
+    ''' </summary>
+    Public Function Main(ByVal logs As String, ByVal ParamArray chars() As String) As PelleNo.Form1
+        Settings.Reset()
+        Settings.LogPath = logs
+        Settings.WarnedOnce = True
+        Settings.AutoLoadList = Join(chars, "|")
+        Dim f As PelleNo.Form1 = Forms.Form1
+        If Not f.Visible Then f.Show()
+        PelleNo.Form1.LogPath = logs
+        f.TabControl1.SelectedTab = f.TabPage1
+        InSettings(f, Sub() Forms.SettingsDialog.LoadNowButton.PerformClick())
+        Return f
     End Function
 
     ''' <summary>
@@ -72,6 +134,7 @@ Friend Module UI
     ''' </summary>
     Public Function MakeLogs(ByVal ParamArray files() As String) As String
         Dim root As String = Path.Combine(Path.GetTempPath(), "PelleNoTests", Guid.NewGuid().ToString("N"), "logs")
+        Directory.CreateDirectory(root)
         For i As Integer = 0 To UBound(files) Step 2
             Dim f As String = Path.Combine(root, files(i))
             Directory.CreateDirectory(Path.GetDirectoryName(f))

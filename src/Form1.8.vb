@@ -39,6 +39,29 @@ Partial Public Class Form1
         ExportDialog.ShowDialog()
     End Sub
 
+    ''' <summary>
+    ''' Launch export dialog box and display the parsed chat log lines to be copied
+    ''' </summary>
+    Private Sub TextExportButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles TextExportButton.Click
+        If TreeView2.Nodes.Count = 0 Then
+            OKDialog.Label1.Text = "Nothing to export.  Select and parse a chat log from the Chat Log Settings window."
+            OKDialog.ShowDialog()
+            Return
+        End If
+
+        ' The CSV box takes the saved choice first, so ExportDialog_Load changes nothing and no
+        ' inventory report replaces the chat lines.
+        ExportDialog.CSVCheckbox.Checked = My.Settings.CSVformat
+        exportResults = ""
+        For Each n As TreeNode In TreeView2.Nodes
+            exportResults = exportResults & n.Text & vbNewLine
+        Next
+        ExportDialog.ResultsPane.Text = exportResults
+
+        ExportDialog.CSVCheckbox.Visible = False
+        ExportDialog.ShowDialog()
+    End Sub
+
     Sub Do_PrintCSV()
         Dim n As TreeNode
         Dim ArgList() As String
@@ -345,6 +368,11 @@ Partial Public Class Form1
         ' Form1_Load opens the tab stored here.
         My.Settings.CurTab = TabControl1.SelectedIndex
         My.Settings.Save()
+    End Sub
+
+    Private Sub TabPage2_Enter(ByVal sender As Object, ByVal e As EventArgs) Handles TabPage2.Enter
+        ' With no log parsed yet, Parse_TextLog's empty-name prompt points to the settings.
+        If TreeView2.Nodes.Count = 0 Then Parse_TextLog("")
     End Sub
 
     '''<summary>

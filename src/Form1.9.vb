@@ -48,6 +48,9 @@ Partial Public Class Form1
         ' Colours are copied from the settings buttons at the start of each parse, so colour
         ' changes take effect on the next parse, not on nodes already shown.
         TreeView2.Font = TextSettingsDialog.FontSample.Font
+        c_Background = TextSettingsDialog.cBtn2_Background.BackColor
+        TreeView2.BackColor = c_Background
+        TreeView3.BackColor = c_Background
         c_SayFromYou = TextSettingsDialog.cBtn_SayFromYou.BackColor
         c_Say = TextSettingsDialog.cBtn_Say.BackColor
         c_TellsFromYou = TextSettingsDialog.cBtn_TellsFromYou.BackColor

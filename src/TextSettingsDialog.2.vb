@@ -235,6 +235,9 @@ Partial Public Class TextSettingsDialog
         logStartDate = DateTimePicker1.Value
         logEndDate = DateTimePicker2.Value
         logLongDiff = Calc_LongDiff(sFirst, curDateStamp, curDateString)
+        ' The pickers filled their labels before this log's difference was known.
+        DateTimePicker_ValueChanged(DateTimePicker1, EventArgs.Empty)
+        DateTimePicker_ValueChanged(DateTimePicker2, EventArgs.Empty)
         ' Parse_DateStamp is called here for its side effect. Each call must run before
         ' curDateStamp is read, since it resets that field to the stamp of the line it was given.
         Dim d1 As String = Parse_DateStamp(sFirst)

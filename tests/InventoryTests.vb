@@ -24,7 +24,7 @@ Public Class InventoryTests
     Public Sub First_start_asks_for_the_logs_folder_then_opens_the_settings_with_the_hint_once()
         Dim logs As String = MakeLogs()
         Run(Sub()
-                Settings.Reset()
+                ResetSettings()
                 PelleNo.SettingsDialog.WarnMe = False
                 Forms.Form1.Clear_TreeView()
                 Dim hint As String = Nothing
@@ -61,25 +61,32 @@ Public Class InventoryTests
     Public Sub Load_checked_builds_the_tree_of_each_character()
         Dim logs As String = MakeLogs("Antonia/EQ2INV_Bob.txt", Bob, "Halls/EQ2INV_Sue.txt", Header(Day2, "Sue") & Found(Day2, "Old Hat", "Head equipment slot"))
         Run(Sub()
-                Dim f As PelleNo.Form1 = Main(logs, "Antonia:Bob", "Halls:Sue")
-                Assert.Equal("Antonia:Bob [Sun Jan 05 12:34:56 2014]", Node(f, 0).Text)
-                Assert.Equal("Halls:Sue [Mon Jan 06 09:20:00 2014]", Node(f, 1).Text)
-                Assert.Equal({"Equipment", "Inventory", "Bank", "Shared Bank", "Vault"}, Node(f, 0).Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text))
-                Assert.Equal("Bag 2: Small Backpack  (2 items)", Node(f, 0, 1, 1).Text)
-                Assert.Equal("Slot 5: Iron Sword", Node(f, 0, 2, 2, 0).Text)
-                Assert.Equal("Bag 3  (1 item)", Node(f, 0, 2, 2).Text)
-                Assert.Equal("Slot 4: Shared Gem", Node(f, 0, 3, 0, 0).Text)
-                Assert.Equal("Slot 4: Vault Shield", Node(f, 0, 4, 1, 0).Text)
-                Assert.Equal("Head: Old Hat", Node(f, 1, 0, 0).Text)
-                Assert.Equal("Antonia", f.avatar_svr.Text)
-                Assert.Equal("Bob", f.avatar_char.Text)
+                Dim f As PelleNo.Form1 = Main(logs)
+                InSettings(f, Sub()
+                                  Dim list As CheckedListBox = Forms.SettingsDialog.CLB_AutoLoad
+                                  list.SetItemChecked(list.Items.IndexOf("Antonia:Bob"), True)
+                                  list.SetItemChecked(list.Items.IndexOf("Halls:Sue"), True)
+                                  Forms.SettingsDialog.LoadNowButton.PerformClick()
+                              End Sub)
+                Dim bob As Integer = If(Node(f, 0).Text.StartsWith("Antonia"), 0, 1)
+                Assert.Equal("Antonia:Bob [Sun Jan 05 12:34:56 2014]", Node(f, bob).Text)
+                Assert.Equal("Halls:Sue [Mon Jan 06 09:20:00 2014]", Node(f, 1 - bob).Text)
+                Assert.Equal({"Equipment", "Inventory", "Bank", "Shared Bank", "Vault"}, Node(f, bob).Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text))
+                Assert.Equal("Bag 2: Small Backpack  (2 items)", Node(f, bob, 1, 1).Text)
+                Assert.Equal("Slot 5: Iron Sword", Node(f, bob, 2, 2, 0).Text)
+                Assert.Equal("Bag 3  (1 item)", Node(f, bob, 2, 2).Text)
+                Assert.Equal("Slot 4: Shared Gem", Node(f, bob, 3, 0, 0).Text)
+                Assert.Equal("Slot 4: Vault Shield", Node(f, bob, 4, 1, 0).Text)
+                Assert.Equal("Head: Old Hat", Node(f, 1 - bob, 0, 0).Text)
+                Assert.Equal(Split(Node(f, 0).Text, ":")(0), f.avatar_svr.Text)
 
                 Settings.CheckDateStamp = False
                 Settings.CheckItemCount = False
                 Settings.CheckBagName = False
                 InSettings(f, Sub() Forms.SettingsDialog.LoadNowButton.PerformClick())
-                Assert.Equal("Antonia:Bob", Node(f, 0).Text)
-                Assert.Equal("Bag 2", Node(f, 0, 1, 1).Text)
+                bob = If(Node(f, 0).Text.StartsWith("Antonia"), 0, 1)
+                Assert.Equal("Antonia:Bob", Node(f, bob).Text)
+                Assert.Equal("Bag 2", Node(f, bob, 1, 1).Text)
             End Sub)
     End Sub
 

@@ -4,7 +4,7 @@ Public Class StartTests
     Public Sub Form1_loads_the_checked_character_without_a_prompt()
         Dim logs As String = MakeLogs("Antonia/EQ2INV_Bob.txt", Header(Day1, "Bob") & Found(Day1, "Iron Sword", "bank bag 3, slot 5"))
         Run(Sub()
-                Settings.Reset()
+                ResetSettings()
                 Settings.LogPath = logs
                 Settings.AutoLoadList = "Antonia:Bob"
                 PelleNo.SettingsDialog.WarnMe = False

@@ -10,10 +10,13 @@ Imports System.Threading
 ''' </summary>
 Friend Module UI
     Private ReadOnly Work As New BlockingCollection(Of Action)
+    Private Courier As Control
     Private ReadOnly Worker As Thread = StartWorker()
 
     Private Function StartWorker() As Thread
         Dim t As New Thread(Sub()
+                                Courier = New Control()
+                                Courier.CreateControl()
                                 For Each a As Action In Work.GetConsumingEnumerable()
                                     a()
                                 Next
@@ -36,7 +39,18 @@ Friend Module UI
                      End Try
                      done.Set()
                  End Sub)
-        If Not done.Wait(60000) Then Throw New TimeoutException("The step waited for a user.")
+        If Not done.Wait(60000) Then
+            ' Close what waits, so the next test finds the program free again.
+            Dim waiting As String = ""
+            Courier.BeginInvoke(Sub()
+                                    For Each w As Form In Application.OpenForms.Cast(Of Form)().Where(Function(o) o.Modal).ToList()
+                                        waiting &= " " & w.Name
+                                        w.DialogResult = DialogResult.Cancel
+                                    Next
+                                End Sub)
+            done.Wait(10000)
+            Throw New TimeoutException("The step waited for a user:" & waiting)
+        End If
         If err IsNot Nothing Then Throw New Exception(err.Message, err)
     End Sub
 
@@ -53,15 +67,31 @@ Friend Module UI
     End Property
 
     ''' <summary>
+    ''' Puts every setting back to its default, as a new user's first start has them; Mono's
+    ''' Reset leaves the settings not yet read as they were saved.
+    ''' </summary>
+    Public Sub ResetSettings()
+        For Each p As Configuration.SettingsProperty In Settings.Properties
+            Settings(p.Name) = New Configuration.SettingsPropertyValue(p).PropertyValue
+        Next
+        Settings.Save()
+    End Sub
+
+    ''' <summary>
     ''' Answers the next showing of a modal dialog as a user would, after an optional look or
     ''' click inside it, and returns the text it showed.
     ''' </summary>
     Public Function Answer(ByVal dialog As Form, ByVal reply As DialogResult, ByVal act As Action, Optional ByVal inside As Action = Nothing) As String
         Dim shown As String = Nothing
+        Dim failed As Exception = Nothing
         Dim h As EventHandler = Sub(s, e)
                                     If shown IsNot Nothing OrElse Not dialog.Visible Then Return
                                     shown = If(dialog.Controls.Find("Label1", True).FirstOrDefault()?.Text, dialog.Text)
-                                    If inside IsNot Nothing Then inside()
+                                    Try
+                                        If inside IsNot Nothing Then inside()
+                                    Catch ex As Exception
+                                        failed = ex
+                                    End Try
                                     If dialog.Visible Then dialog.DialogResult = reply
                                 End Sub
         AddHandler Application.Idle, h
@@ -70,6 +100,7 @@ Friend Module UI
         Finally
             RemoveHandler Application.Idle, h
         End Try
+        If failed IsNot Nothing Then Throw New Exception(failed.Message, failed)
         Return shown
     End Function
 
@@ -81,24 +112,25 @@ Friend Module UI
     End Sub
 
     ''' <summary>
-    ''' Picks a file or folder in the open, save or folder dialog that act shows, or cancels it
+    ''' Picks a file, folder, colour or font in the dialog that act shows, or cancels it
     ''' for "", through the controls of Mono's dialog window.
     ''' </summary>
-    Public Sub Choose(ByVal dialog As CommonDialog, ByVal pick As String, ByVal act As Action)
+    Public Sub Choose(ByVal dialog As CommonDialog, ByVal pick As Object, ByVal act As Action)
         Dim t As New Windows.Forms.Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
-                               t.Stop()
                                Dim all As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
                                Dim field As Func(Of String, Object) = Function(n) If(GetType(FileDialog).GetField(n, all), dialog.GetType().GetField(n, all)).GetValue(dialog)
-                               If TypeOf dialog Is FolderBrowserDialog And pick <> "" Then
+                               Dim press As Button = CType(field(If(Equals(pick, ""), "cancelButton", If(TypeOf dialog Is FileDialog, "openSaveButton", "okButton"))), Button)
+                               If Not press.Visible Then Return
+                               t.Stop()
+                               If TypeOf pick Is Color Or TypeOf pick Is Font Then
+                                   CallByName(dialog, If(TypeOf pick Is Color, "Color", "Font"), CallType.Set, pick)
+                               ElseIf TypeOf dialog Is FolderBrowserDialog Then
                                    CType(dialog, FolderBrowserDialog).SelectedPath = pick
-                                   CType(field("okButton"), Button).PerformClick()
-                               ElseIf pick <> "" Then
+                               ElseIf Not Equals(pick, "") Then
                                    CType(field("fileNameComboBox"), ComboBox).Text = pick
-                                   CType(field("openSaveButton"), Button).PerformClick()
-                               Else
-                                   CType(field("cancelButton"), Button).PerformClick()
                                End If
+                               press.PerformClick()
                            End Sub
         t.Start()
         act()
@@ -113,20 +145,30 @@ Friend Module UI
     End Sub
 
     ''' <summary>
-    ''' The program's main window, started once as the program starts it, with these characters
-    ''' loaded from logs as the settings dialog's "Load Checked" loads them.
+    ''' The program as a new user starts it, on logs and with these characters checked for the
+    ''' auto-load.
     ''' </summary>
     Public Function Main(ByVal logs As String, ByVal ParamArray chars() As String) As PelleNo.Form1
-        Settings.Reset()
+        ResetSettings()
         Settings.LogPath = logs
         Settings.WarnedOnce = True
         Settings.AutoLoadList = Join(chars, "|")
-        Dim f As PelleNo.Form1 = Forms.Form1
-        If Not f.Visible Then f.Show()
-        PelleNo.Form1.LogPath = logs
+        Dim f As PelleNo.Form1 = Restart()
         f.TabControl1.SelectedTab = f.TabPage1
-        InSettings(f, Sub() Forms.SettingsDialog.LoadNowButton.PerformClick())
         Return f
+    End Function
+
+    ''' <summary>
+    ''' Closes the program's windows and starts it again on the saved settings, as its next start
+    ''' does.
+    ''' </summary>
+    Public Function Restart() As PelleNo.Form1
+        Forms.Form1.Clear_TreeView()
+        For Each p As PropertyInfo In GetType(PelleNo.My.MyProject.MyForms).GetProperties()
+            p.SetValue(Forms, Nothing)
+        Next
+        Forms.Form1.Show()
+        Return Forms.Form1
     End Function
 
     ''' <summary>

@@ -347,16 +347,10 @@ Public Class ChatTests
     Public Sub Entering_the_chat_tab_before_a_parse_points_to_the_settings()
         Dim logs As String = MakeLogs("Antonia/EQ2INV_Bob.txt", Header(Day1, "Bob"))
         Run(Sub()
-                ResetSettings()
-                Settings.LogPath = logs
-                Settings.AutoLoadList = "Antonia:Bob"
-                Forms.Form1.Clear_TreeView()
-                Using f As New PelleNo.Form1
-                    f.Show()
-                    f.TextSearchStatus.Text = ""
-                    Raise(f.TabPage2, "OnEnter", EventArgs.Empty)
-                    Assert.Equal("Select a log from the Settings window -->", f.TextSearchStatus.Text)
-                End Using
+                Dim f As PelleNo.Form1 = Main(logs, "Antonia:Bob")
+                f.TextSearchStatus.Text = ""
+                Raise(f.TabPage2, "OnEnter", EventArgs.Empty)
+                Assert.Equal("Select a log from the Settings window -->", f.TextSearchStatus.Text)
             End Sub)
     End Sub
 

@@ -164,6 +164,7 @@ Friend Module UI
     ''' </summary>
     Public Function Restart() As PelleNo.Form1
         Forms.Form1.Clear_TreeView()
+        PelleNo.SettingsDialog.WarnMe = False
         For Each p As PropertyInfo In GetType(PelleNo.My.MyProject.MyForms).GetProperties()
             p.SetValue(Forms, Nothing)
         Next

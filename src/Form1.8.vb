@@ -52,10 +52,7 @@ Partial Public Class Form1
         ' The CSV box takes the saved choice first, so ExportDialog_Load changes nothing and no
         ' inventory report replaces the chat lines.
         ExportDialog.CSVCheckbox.Checked = My.Settings.CSVformat
-        exportResults = ""
-        For Each n As TreeNode In TreeView2.Nodes
-            exportResults = exportResults & n.Text & vbNewLine
-        Next
+        exportResults = String.Join(vbNewLine, TreeView2.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text)) & vbNewLine
         ExportDialog.ResultsPane.Text = exportResults
 
         ExportDialog.CSVCheckbox.Visible = False

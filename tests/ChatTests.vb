@@ -12,6 +12,10 @@ Public Class ChatTests
         Return "(" & stamp & ")[" & shown.ToString("ddd MMM dd HH:mm:ss yyyy", CultureInfo.InvariantCulture) & "] " & text & vbLf
     End Function
 
+    Private Shared Function Many(ByVal count As Integer) As String
+        Return String.Concat(Enumerable.Range(0, count).Select(Function(i) Said(i, "You say, ""line " & i & " of a large log""")))
+    End Function
+
     Private Shared ReadOnly Log As String =
         Said(0, "\aPC -1 Bob:Bob\/a says to the group, ""hello""") &
         Said(60, "You say to the group, ""hi all""") &
@@ -207,12 +211,8 @@ Public Class ChatTests
     <Fact>
     Public Sub Esc_aborts_the_parse_and_prompts_stop_it_before_it_starts()
         Dim logs As String = Nothing
-        Dim big As New Text.StringBuilder
-        For i As Integer = 0 To 20000
-            big.Append(Said(i, "You say, ""line " & i & """"))
-        Next
         Run(Sub()
-                Dim f As PelleNo.Form1 = Start(logs, big.ToString())
+                Dim f As PelleNo.Form1 = Start(logs, Many(20000))
                 Dim d As PelleNo.TextSettingsDialog = Forms.TextSettingsDialog
                 Dim esc As New Windows.Forms.Timer With {.Interval = 200}
                 AddHandler esc.Tick, Sub()
@@ -357,12 +357,8 @@ Public Class ChatTests
     <Fact>
     Public Sub Split_cuts_a_large_log_into_parts_that_hold_every_line()
         Dim logs As String = Nothing
-        Dim big As New Text.StringBuilder
-        For i As Integer = 0 To 14000
-            big.Append(Said(i, "You say, ""line " & i & " of the large log"""))
-        Next
         Run(Sub()
-                Dim f As PelleNo.Form1 = Start(logs, big.ToString())
+                Dim f As PelleNo.Form1 = Start(logs, Many(14000))
                 Dim d As PelleNo.TextSettingsDialog = Forms.TextSettingsDialog
                 Dim s As PelleNo.SplitDialog = Forms.SplitDialog
                 Dim file As String = logs & "/Antonia/eq2log_Bob.txt"
@@ -370,7 +366,7 @@ Public Class ChatTests
                 InChatSettings(f, "", Sub() Answer(s, DialogResult.Cancel, Sub() d.SplitButton.PerformClick(),
                     Sub()
                         Choose(f.OpenFileDialog1, file, Sub() s.Split_LoadBtn.PerformClick())
-                        Assert.Equal("14,001 lines", s.SplitLineCount.Text)
+                        Assert.Equal("14,000 lines", s.SplitLineCount.Text)
                         s.Split_nud.Value = 3
                         s.OK_Button.PerformClick()
                         Assert.True(s.ViewExplorer.Visible)

@@ -11,12 +11,14 @@ Imports System.Threading
 Friend Module UI
     Private ReadOnly Work As New BlockingCollection(Of Action)
     Private Courier As Control
+    Private Swallowed As Exception
     Private ReadOnly Worker As Thread = StartWorker()
 
     Private Function StartWorker() As Thread
         Dim t As New Thread(Sub()
                                 Courier = New Control()
                                 Courier.CreateControl()
+                                AddHandler Application.ThreadException, Sub(s, e) Swallowed = e.Exception
                                 For Each a As Action In Work.GetConsumingEnumerable()
                                     a()
                                 Next
@@ -32,8 +34,11 @@ Friend Module UI
         Dim done As New ManualResetEventSlim
         Work.Add(Sub()
                      Try
+                         Swallowed = Nothing
                          body()
                          Application.DoEvents()
+                         ' An exception in an event handler stops there and reaches only this hook.
+                         If Swallowed IsNot Nothing Then err = Swallowed
                      Catch ex As Exception
                          err = ex
                      End Try

@@ -173,8 +173,9 @@ Public Class ChatTests
                         d.DateTimePicker2.Value = New Date(2014, 1, 6, 4, 28, 0)
                         d.OK_Button.PerformClick()
                     End Sub)
-                Assert.Equal({"tells you", "You tell Ann", "guild news", "You looted", "You gain", "You mine", "You have killed"},
-                             Parsed(f).Select(Function(t) {"tells you", "You tell Ann", "guild news", "You looted", "You gain", "You mine", "You have killed"}.First(Function(p) t.Contains(p) Or p = "You have killed")))
+                Dim inRange As String() = {"tells you", "You tell Ann", "guild news", "You looted", "You gain", "You mine", "You have killed"}
+                Assert.Equal(inRange.Length, Parsed(f).Length)
+                Assert.All(inRange.Zip(Parsed(f), Function(p, t) t.Contains(p)), Sub(found) Assert.True(found))
 
                 InChatSettings(f, "",
                     Sub()

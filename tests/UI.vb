@@ -16,8 +16,12 @@ Friend Module UI
 
     Private Function StartWorker() As Thread
         Dim t As New Thread(Sub()
-                                Courier = New Control()
-                                Courier.CreateControl()
+                                Try
+                                    Courier = New Control()
+                                    Courier.CreateControl()
+                                Catch ex As Exception
+                                    ' With no display each step fails at once, on the same cause.
+                                End Try
                                 AddHandler Application.ThreadException, Sub(s, e) Swallowed = e.Exception
                                 For Each a As Action In Work.GetConsumingEnumerable()
                                     a()
@@ -47,7 +51,7 @@ Friend Module UI
         If Not done.Wait(60000) Then
             ' Close what waits, so the next test finds the program free again.
             Dim waiting As String = ""
-            Courier.BeginInvoke(Sub()
+            Courier?.BeginInvoke(Sub()
                                     For Each w As Form In Application.OpenForms.Cast(Of Form)().Where(Function(o) o.Modal).ToList()
                                         waiting &= " " & w.Name
                                         w.DialogResult = DialogResult.Cancel

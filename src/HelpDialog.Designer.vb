@@ -37,7 +37,7 @@ Partial Class HelpDialog
         Me.Label1.TabIndex = 0
         Me.Label1.Text = "Settings (gear button): choose your EverQuest II 'logs' folder, tick the characters to show and press " & _
             """Load Checked"", or use ""Add Log..."" for a plain chat log.  An inventory log is EQ2INV_<name>.txt " & _
-            "in the server's folder; the EQ2Inventory button on the Persona window writes it in game." & vbCrLf & vbCrLf & _
+            "in the server's folder." & vbCrLf & vbCrLf & _
             "Click a bag picture or a container name to open it in the list, and click a list entry to mark its " & _
             "bag.  ""+ Expand All"" opens every character.  Right-click an entry to expand or collapse it, or an " & _
             "item for a web look-up or an in-game link to paste with Ctrl+V." & vbCrLf & vbCrLf & _

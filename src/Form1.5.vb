@@ -203,7 +203,7 @@ Partial Public Class Form1
 
     Public Function Get_CharSlot(ByVal charName As String)
 
-        Dim L_charSLOT As Integer = 0
+        Dim L_charSLOT As Integer = -1
         For cont = 0 To UBound(Chara)
             If Chara(cont, 0, 0) = charName Then
                 L_charSLOT = cont
@@ -211,8 +211,8 @@ Partial Public Class Form1
             End If
         Next
 
-        ' 0 is also the not-found value here.
-        If L_charSLOT = 0 Then
+        ' -1 is the not-found value here, since slot 0 is a real slot.
+        If L_charSLOT = -1 Then
 
             For cont = 0 To UBound(Chara)
                 ' A VB string compare treats an unset (Nothing) cell as equal to "", so never-used
@@ -223,7 +223,7 @@ Partial Public Class Form1
 
                     TreeView1.Nodes.Add(charName)
                     ' This assumes the root node index equals the slot. It holds only while root
-                    ' nodes are added in slot order. If no slot is free, nothing is added and 0 is
+                    ' nodes are added in slot order. If no slot is free, nothing is added and -1 is
                     ' returned.
                     TreeView1.Nodes(cont).Tag = charName
 
@@ -241,6 +241,8 @@ Partial Public Class Form1
 
     Private Sub TreeView_NodeClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeNodeMouseClickEventArgs) Handles TreeView1.NodeMouseClick, TreeView4.NodeMouseClick
         Dim iString() As String
+        ' The blank row that ends the search results has neither a tag nor a parent.
+        If e.Node.Tag = "" And e.Node.Parent Is Nothing Then Exit Sub
         ' Empty tags and link tags ("\a...") fall back to the parent tag. Appending "||"
         ' guarantees that iString(1) and iString(2) exist. Example: "Bob|Bank" gives
         ' {"Bob","Bank","",""}.
@@ -268,7 +270,8 @@ Partial Public Class Form1
 
         Move_Marker(iString(1), myCont2)
 
-        If e.Button = System.Windows.Forms.MouseButtons.Right Then
+        ' The menus act on TreeView1, so a right-click in the search results selects nothing.
+        If e.Button = System.Windows.Forms.MouseButtons.Right And sender Is TreeView1 Then
             ' Select the clicked node
             TreeView1.SelectedNode = e.Node
 
@@ -434,6 +437,8 @@ Partial Public Class Form1
     End Sub
 
     Public Sub Create_TreeView(ByVal iChar As Integer)
+        RemoveHandler TreeView1.AfterCollapse, AddressOf TreeView1_AfterCollapse
+        RemoveHandler TreeView1.AfterExpand, AddressOf TreeView1_AfterExpand
         AddHandler TreeView1.AfterCollapse, AddressOf TreeView1_AfterCollapse
         AddHandler TreeView1.AfterExpand, AddressOf TreeView1_AfterExpand
 

@@ -218,7 +218,11 @@ Partial Public Class Form1
                 logLine = aSplit(i)
                 iTag = InStr(logLine, sTag_Found1)
                 If iTag > 0 Then
-                    Parse_Line(iChar, logLine, iTag)
+                    ' A line that cannot be placed is skipped, and the lines after it still load.
+                    Try
+                        Parse_Line(iChar, logLine, iTag)
+                    Catch ex As Exception
+                    End Try
                 End If
             Next
         Catch ex As Exception

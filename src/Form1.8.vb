@@ -66,13 +66,14 @@ Partial Public Class Form1
 
         curSvr = ""
         curChar = ""
-        curCont = ""
-        curBag = ""
-        curSlot = ""
 
         For Each n In TreeView1.Nodes
             ' build character line
             CurrentDelim = ""
+            ' Each character starts with no container, bag or slot from the one before.
+            curCont = ""
+            curBag = ""
+            curSlot = ""
 
             ' Colon is tested before backslash and slash, so a name holding several of these
             ' splits at the colon. Top-level text must look like "Server:Name ...", giving

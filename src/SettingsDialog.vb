@@ -217,8 +217,8 @@ Public Class SettingsDialog
         My.Settings.TabSpaces = TabSpaces.Value
 
 
-        ' As in TextChanged, an empty separator passes this test.
-        If InStr(",;#*|", CSVSeparator.Text) = 0 Then
+        ' InStr finds an empty string at position 1, so an empty separator needs its own test.
+        If InStr(",;#*|", CSVSeparator.Text) = 0 Or CSVSeparator.Text = "" Then
             CSVSeparator.Text = ","
         End If
 
@@ -228,9 +228,20 @@ Public Class SettingsDialog
     End Sub
 
 
+    ''' <summary>
+    ''' The spin box raises no Click when its value is typed or changed with the keyboard.
+    ''' </summary>
+    Private Sub TabSpaces_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabSpaces.ValueChanged
+        ' The designer's value, set before the form has a handle, is not the user's.
+        If Not IsHandleCreated Then Exit Sub
+        My.Settings.TabSpaces = TabSpaces.Value
+        My.Settings.Save()
+    End Sub
+
     Private Sub CSVSeparator_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CSVSeparator.TextChanged
         ' Assigning Text here raises TextChanged once more; the comma then passes, so it does not
-        ' loop. An empty box passes the test and is saved as empty.
+        ' loop. An empty box is not saved, so the separator saved last stays until one is typed.
+        If CSVSeparator.Text = "" Then Exit Sub
         If InStr(",;#*|", CSVSeparator.Text) = 0 Then
             CSVSeparator.Text = ","
         End If

@@ -78,6 +78,7 @@ Public Class SplitDialog
         ' 2 parts gives 2,500,300.
         splitsize = Calc_SplitFileSize(fileSize) + 300
         rc = 0
+        cancelClicked = False
         Split_Status.Text = "Splitting file " & SplitLogLabel.Text & vbCrLf & "Press Cancel to abort" & vbCrLf
         OK_Button.Enabled = False
         Close_Button.Text = "Cancel"
@@ -97,7 +98,9 @@ Public Class SplitDialog
         ' Split_nud allows only 2 to 10.
         For cnt = 1 To Split_nud.Value
             work = Mid(readString, f_start, CInt(splitsize))
-            If Len(work) >= splitsize Then
+            ' The last part takes the whole remainder, which the earlier cuts may have made longer
+            ' than the budget.
+            If Len(work) >= splitsize And cnt < Split_nud.Value Then
                 ' InStrRev gives the 1-based position of the CR in the last CRLF, and +1 takes the
                 ' LF as well, so each full part ends on a line break. Example: "ab" & vbCrLf &
                 ' "cd" gives 3, so the part is 4 characters long.
@@ -105,7 +108,7 @@ Public Class SplitDialog
                 curpos = curpos + curfilelength
                 entireFile = Mid(readString, f_start, CInt(curfilelength))
             Else
-                curfilelength = Len(work)
+                curfilelength = Len(readString) - f_start + 1
                 curpos = curpos + curfilelength
                 entireFile = Mid(readString, f_start, CInt(curfilelength))
             End If
@@ -115,10 +118,14 @@ Public Class SplitDialog
             ' first character after the previous part.
             f_start = CInt(curpos + 1)
 
+            ' Lets a Cancel click through between parts.
+            My.Application.DoEvents()
+            If cancelClicked Then Split_Status.AppendText("Split operation cancelled." & vbCrLf) : retstring = "abort"
             ' "abort" stops the remaining parts, and parts already written are kept.
             If retstring = "abort" Then Exit For
 
         Next
+        sr.Close()
 
         Split_Status.AppendText("Done.")
         ViewExplorer.Visible = True
@@ -138,6 +145,9 @@ Public Class SplitDialog
             If Strings.Right(FQDN, Len(".txt")) = ".txt" Then
                 ' "_N" goes in before ".txt", so part 3 of log.txt becomes log_3.txt.
                 FQDN = Strings.Left(FQDN, Len(FQDN) - Len(".txt")) & "_" & curFileIndex.ToString & ".txt"
+            Else
+                ' Any other name gets "_N" at its end, so no part is written over the original.
+                FQDN = FQDN & "_" & curFileIndex.ToString
             End If
 
             ' This sentinel is not DialogResult.Cancel (2), so the part is written when no file
@@ -162,8 +172,9 @@ Public Class SplitDialog
             If retval <> 2 Then
                 Split_Status.AppendText("Processing file " & Microsoft.VisualBasic.FileIO.FileSystem.GetName(FQDN) & vbCrLf)
                 sw = My.Computer.FileSystem.OpenTextFileWriter(FQDN, False)
-                sw.WriteLine(entireFile)
-                sw.Close()
+                Using sw
+                    sw.WriteLine(entireFile)
+                End Using
             End If
         Catch excpt As Exception
             message = "The file could not be written: " & excpt.Message

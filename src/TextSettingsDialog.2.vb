@@ -70,7 +70,7 @@ Partial Public Class TextSettingsDialog
         Dim mCollection As MatchCollection = r.Matches(s)
         If mCollection.Count > 0 Then numMatches += 1
 
-        rPattern = "^(.*)\[[Sun\s|Mon\s|Tue\s|Wed\s|Thu\s|Fri\s|Sat\s].*?\]\s(.*)"
+        rPattern = "^(.*)\[(Sun|Mon|Tue|Wed|Thu|Fri|Sat)\s.*?\]\s(.*)"
         r = New Regex(rPattern)
 
         mCollection = r.Matches(s)
@@ -201,6 +201,8 @@ Partial Public Class TextSettingsDialog
             If Reader.EndOfStream Then Exit Do
         Loop
 
+        ' ReadLine gives Nothing on an empty file, which Validate_TextLog must not get.
+        If sFirst Is Nothing Then sFirst = ""
         firstLineValidated = Validate_TextLog(sFirst)
 
         Do Until Reader.EndOfStream
@@ -284,7 +286,7 @@ resetProgressBar:
             curDateStamp = CLng(Mid(s, InStr(s, "(") + 1, InStr(s, ")") - 2))
         End If
 
-        rPattern = "^(.*)\[[Sun\s|Mon\s|Tue\s|Wed\s|Thu\s|Fri\s|Sat\s].*?\]\s(.*)"
+        rPattern = "^(.*)\[(Sun|Mon|Tue|Wed|Thu|Fri|Sat)\s.*?\]\s(.*)"
         r = New Regex(rPattern)
         mCollection = r.Matches(s)
         'get curDateString

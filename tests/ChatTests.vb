@@ -88,6 +88,10 @@ Public Class ChatTests
                     Sub() Choose(f.OpenFileDialog1, logs & "/Antonia/EQ2INV_Bob.txt", Sub() d.LoadLogBtn.PerformClick())))
                 Assert.StartsWith("Cannot parse start and end datestamps", refused)
                 Assert.True(d.AllDates.Checked And d.AllLines.Checked)
+                IO.File.WriteAllText(logs & "/Antonia/eq2log_Empty.txt", "")
+                InChatSettings(f, "", Sub() refused = Answer(Forms.OKDialog, DialogResult.OK,
+                    Sub() Choose(f.OpenFileDialog1, logs & "/Antonia/eq2log_Empty.txt", Sub() d.LoadLogBtn.PerformClick())))
+                Assert.StartsWith("Cannot parse start and end datestamps", refused)
             End Sub)
     End Sub
 
@@ -394,6 +398,19 @@ Public Class ChatTests
                 InChatSettings(f, "", Sub() Answer(s, DialogResult.Cancel, Sub() d.SplitButton.PerformClick(),
                     Sub() small = Answer(Forms.OKDialog, DialogResult.OK, Sub() Choose(f.OpenFileDialog1, logs & "/Antonia/EQ2INV_Bob.txt", Sub() s.Split_LoadBtn.PerformClick()))))
                 Assert.Equal("EQ2INV_Bob.txt is too small to split. File must be at least 1,000 KB in size.", small)
+
+                Dim longLog As String = logs & "/Antonia/eq2log_Long.log"
+                Dim longText As String = String.Concat(Enumerable.Range(0, 601).Select(Function(i) Said(i, "You say, """ & New String("x"c, 1950) & """"))).Replace(vbLf, vbCrLf)
+                IO.File.WriteAllText(longLog, longText)
+                InChatSettings(f, "", Sub() Answer(s, DialogResult.Cancel, Sub() d.SplitButton.PerformClick(),
+                    Sub()
+                        Choose(f.OpenFileDialog1, longLog, Sub() s.Split_LoadBtn.PerformClick())
+                        s.Split_nud.Value = 3
+                        Answer(Forms.YesNoDialog, DialogResult.OK, Sub() s.OK_Button.PerformClick())
+                    End Sub))
+                Assert.Equal(longText, IO.File.ReadAllText(longLog))
+                Assert.Equal(longText.Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries),
+                             String.Concat(Enumerable.Range(1, 3).Select(Function(n) IO.File.ReadAllText(longLog & "_" & n))).Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries))
             End Sub)
     End Sub
 

@@ -145,6 +145,7 @@ Public Class InventoryTests
         Dim logs As String = MakeLogs("Antonia/EQ2INV_Bob.txt", Header(Day1, "Bob") &
             Found(Day1, "Left Bracer", "Wrist equipment slot") & Found(Day1, "Left Bracer", "Wrist equipment slot") &
             Found(Day1, "Right Bracer", "Wrist equipment slot") & Found(Day1, "Fine Cloak", "Cloak equipment slot") &
+            Day1 & "Found \aITEM 1 2:Odd Thing\/a." & vbLf & Found(Day1, "Stray Bag", "inventory slot 9") &
             Found(Day1, "Lost Item", "inventory bag 18, slot 1") & Found(Day1, "Bank Box", "bank slot 3") &
             Found(Day1, "Shared Chest", "shared bank slot 1") & Found(Day1, "Vault Crate", "house vault slot 2") &
             Found(Day1, "Sack Item", "inventory bag 6, slot 12"))
@@ -156,6 +157,8 @@ Public Class InventoryTests
                 Assert.Equal("Bag 2: Vault Crate", Node(f, 0, 4, 1).Text)
                 Assert.Equal("Slot 12: Sack Item", Node(f, 0, 1, 5, 0).Text)
                 Assert.Equal(1, Node(f, 0, 1).Nodes.Cast(Of TreeNode)().Sum(Function(n) n.Nodes.Count))
+                Assert.Equal(0, f.Get_CharSlot("Antonia:Bob"))
+                Assert.Equal(1, f.TreeView1.Nodes.Count)
             End Sub)
     End Sub
 
@@ -218,6 +221,11 @@ Public Class InventoryTests
                 Assert.Equal({"Antonia:Bob [Sun Jan 05 12:34:56 2014]\Inventory\Bag 2: Small Backpack  (2 items)\Slot 1: Gold Ring",
                               "Antonia:Bob [Sun Jan 05 12:34:56 2014]\Inventory\Bag 2: Small Backpack  (2 items)\Slot 2: Silver Ring", " "},
                              f.TreeView4.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text))
+                f.TreeView1.SelectedNode = Node(f, 0)
+                For Each row As TreeNode In f.TreeView4.Nodes
+                    Raise(f.TreeView4, "OnNodeMouseClick", New TreeNodeMouseClickEventArgs(row, MouseButtons.Right, 1, 0, 0))
+                Next
+                Assert.Same(Node(f, 0), f.TreeView1.SelectedNode)
 
                 f.SearchText.Text = ""
                 f.SearchButton.PerformClick()
@@ -236,7 +244,10 @@ Public Class InventoryTests
         Dim saved As String = Path.Combine(Path.GetDirectoryName(logs), "report.csv")
         Run(Sub()
                 Dim f As PelleNo.Form1 = Main(logs, "Antonia:Bob")
-                Settings.TabSpaces = 2
+                InSettings(f, Sub()
+                                  Forms.SettingsDialog.TabSpaces.DownButton()
+                                  Forms.SettingsDialog.TabSpaces.DownButton()
+                              End Sub)
                 Dim report As String = Nothing, csv As String = Nothing
                 Answer(Forms.ExportDialog, DialogResult.Cancel, Sub() f.ExportButton.PerformClick(),
                     Sub()
@@ -255,6 +266,8 @@ Public Class InventoryTests
                 f.Clear_TreeView()
                 Dim empty As String = Answer(Forms.OKDialog, DialogResult.OK, Sub() f.ExportButton.PerformClick())
                 Assert.StartsWith("Nothing to export.", empty)
+                Restart()
+                Assert.Equal(2, Settings.TabSpaces)
             End Sub)
     End Sub
 
@@ -270,6 +283,14 @@ Public Class InventoryTests
                 PelleNo.Form1.exportResults = ""
                 f.Do_PrintCSV()
                 Assert.Equal("Bob;Equipment;Worn;Helm of Might" & vbNewLine & "Bob;Bank;Bag 3;Iron Sword" & vbNewLine, PelleNo.Form1.exportResults)
+
+                InSettings(f, Sub() Forms.SettingsDialog.CSVSeparator.Text = "")
+                Assert.Equal(";", Settings.CSVSeparator)
+                InSettings(f, Sub()
+                                  Forms.SettingsDialog.CSVSeparator.Text = ""
+                                  Raise(Forms.SettingsDialog.CheckBag, "OnClick", EventArgs.Empty)
+                              End Sub)
+                Assert.Equal(",", Settings.CSVSeparator)
             End Sub)
     End Sub
 

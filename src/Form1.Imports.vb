@@ -1,7 +1,6 @@
 #Region "Imports"
 Imports System.Drawing.Drawing2D
 Imports System.Drawing.Text
-Imports PelleNo.Helpers
 #End Region
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form

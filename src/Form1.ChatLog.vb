@@ -176,108 +176,108 @@ Partial Public Class Form1
                 ElseIf s_KeyWord2 <> "" And InStr(LCase(tmpLine), s_KeyWord2) And TextSettingsDialog.ckKey2.Checked Then
                     ProcessedLine = Process_Line(tmpLine)
                     Add_Node(ProcessedLine, c_Key2)
-                ElseIf InStr(tmpLine, filt(8)) <> 0 Then 'Officer
+                ElseIf InStr(tmpLine, filt(_OfficerFromYou)) <> 0 Then 'Officer
                     If TextSettingsDialog.ckOfficerFromYou.Checked = True Then
                         ProcessedLine = Process_Line(tmpLine)
                         Add_Node(ProcessedLine, c_OfficerFromYou)
                     End If
-                ElseIf InStr(tmpLine, filt(21)) <> 0 Then
+                ElseIf InStr(tmpLine, filt(_Officer)) <> 0 Then
                     If TextSettingsDialog.ckOfficer.Checked = True Then
                         ProcessedLine = Process_Line(tmpLine)
                         Add_Node(ProcessedLine, c_Officer)
                     End If
-                ElseIf InStr(tmpLine, filt(4)) And InStr(tmpLine, "),") = 0 Then 'Tells From You
+                ElseIf InStr(tmpLine, filt(_TellsFromYou)) And InStr(tmpLine, "),") = 0 Then 'Tells From You
                     If TextSettingsDialog.ckTellsFromYou.Checked = True Then
                         ProcessedLine = Process_Line(tmpLine)
                         Add_Node(ProcessedLine, c_TellsFromYou)
                     End If
-                ElseIf InStr(tmpLine, filt(17)) <> 0 Then
+                ElseIf InStr(tmpLine, filt(_Tells)) <> 0 Then
                     If TextSettingsDialog.ckTells.Checked = True Then 'Tells TO Character
                         ProcessedLine = Process_Line(tmpLine)
                         Add_Node(ProcessedLine, c_Tells)
                     End If
-                ElseIf (InStr(tmpLine, filt(12)) And InStr(tmpLine, "),") <> 0) Or InStr(tmpLine, filt(13)) _
-                    Or InStr(tmpLine, filt(14)) Then
+                ElseIf (InStr(tmpLine, filt(_ChannelFromYou1)) And InStr(tmpLine, "),") <> 0) Or InStr(tmpLine, filt(_ChannelFromYou2)) _
+                    Or InStr(tmpLine, filt(_ChannelFromYou3)) Then
                     If TextSettingsDialog.ckChannelFromYou.Checked = True Then
                         ProcessedLine = Process_Line(tmpLine)
                         Add_Node(ProcessedLine, c_ChannelFromYou)
                     End If
-                ElseIf (InStr(tmpLine, filt(25)) And InStr(tmpLine, "),") <> 0) Then
+                ElseIf (InStr(tmpLine, filt(_Channel)) And InStr(tmpLine, "),") <> 0) Then
                     If TextSettingsDialog.ckChannel.Checked = True Then
                         ProcessedLine = Process_Line(tmpLine)
                         Add_Node(ProcessedLine, c_Channel)
                     End If
-                ElseIf InStr(tmpLine, filt(5)) <> 0 Then 'Group From You
+                ElseIf InStr(tmpLine, filt(_GroupChatFromYou)) <> 0 Then 'Group From You
                     If TextSettingsDialog.ckGroupChatFromYou.Checked = True Then
                         ProcessedLine = Process_Line(tmpLine)
                         Add_Node(ProcessedLine, c_GroupChatFromYou)
                     End If
-                ElseIf InStr(tmpLine, filt(18)) <> 0 Then
+                ElseIf InStr(tmpLine, filt(_GroupChat)) <> 0 Then
                     If TextSettingsDialog.ckGroupChat.Checked = True Then 'Group TO Character
                         ProcessedLine = Process_Line(tmpLine)
                         Add_Node(ProcessedLine, c_GroupChat)
                     End If
-                ElseIf InStr(tmpLine, filt(7)) <> 0 Then  'Guild From You
+                ElseIf InStr(tmpLine, filt(_GuildChatFromYou)) <> 0 Then  'Guild From You
                     If TextSettingsDialog.ckGuildChatFromYou.Checked = True Then
                         ProcessedLine = Process_Line(tmpLine)
                         Add_Node(ProcessedLine, c_GuildChatFromYou)
                     End If
-                ElseIf InStr(tmpLine, filt(20)) <> 0 Then
+                ElseIf InStr(tmpLine, filt(_GuildChat)) <> 0 Then
                     If TextSettingsDialog.ckGuildChat.Checked = True Then 'Guild TO Character
                         ProcessedLine = Process_Line(tmpLine)
                         Add_Node(ProcessedLine, c_GuildChat)
                     End If
-                ElseIf InStr(tmpLine, filt(6)) <> 0 Then 'Raid From You
+                ElseIf InStr(tmpLine, filt(_RaidChatFromYou)) <> 0 Then 'Raid From You
                     If TextSettingsDialog.ckRaidChatFromYou.Checked = True Then
                         ProcessedLine = Process_Line(tmpLine)
                         Add_Node(ProcessedLine, c_RaidChatFromYou)
                     End If
-                ElseIf InStr(tmpLine, filt(19)) <> 0 Then
+                ElseIf InStr(tmpLine, filt(_RaidChat)) <> 0 Then
                     If TextSettingsDialog.ckRaidChat.Checked = True Then 'Raid TO Character
                         ProcessedLine = Process_Line(tmpLine)
                         Add_Node(ProcessedLine, c_RaidChat)
                     End If
-                ElseIf (InStr(tmpLine, filt(1)) Or InStr(tmpLine, filt(2)) Or InStr(tmpLine, filt(3))) Then
+                ElseIf (InStr(tmpLine, filt(_SayFromYou1)) Or InStr(tmpLine, filt(_SayFromYou2)) Or InStr(tmpLine, filt(_SayFromYou3))) Then
                     If TextSettingsDialog.ckSayFromYou.Checked = True Then
                         ProcessedLine = Process_Line(tmpLine)
                         Add_Node(ProcessedLine, c_SayFromYou)
                     End If
-                ElseIf (InStr(tmpLine, filt(15)) Or InStr(tmpLine, filt(16))) Then
+                ElseIf (InStr(tmpLine, filt(_Say1)) Or InStr(tmpLine, filt(_Say2))) Then
                     If TextSettingsDialog.ckSay.Checked = True Then
                         ProcessedLine = Process_Line(tmpLine)
                         Add_Node(ProcessedLine, c_Say)
                     End If
-                ElseIf (InStr(tmpLine, filt(10)) Or InStr(tmpLine, filt(11))) Then
+                ElseIf (InStr(tmpLine, filt(_ShoutFromYou1)) Or InStr(tmpLine, filt(_ShoutFromYou2))) Then
                     If TextSettingsDialog.ckShoutFromYou.Checked = True Then
                         ProcessedLine = Process_Line(tmpLine)
                         Add_Node(ProcessedLine, c_ShoutFromYou)
                     End If
-                ElseIf (InStr(tmpLine, filt(23)) Or InStr(tmpLine, filt(24))) Then
+                ElseIf (InStr(tmpLine, filt(_Shout1)) Or InStr(tmpLine, filt(_Shout2))) Then
                     If TextSettingsDialog.ckShout.Checked = True Then
                         ProcessedLine = Process_Line(tmpLine)
                         Add_Node(ProcessedLine, c_Shout)
                     End If
-                ElseIf InStr(tmpLine, filt(9)) Then
+                ElseIf InStr(tmpLine, filt(_OOCFromYou)) Then
                     If TextSettingsDialog.ckOOCFromYou.Checked = True Then
                         ProcessedLine = Process_Line(tmpLine)
                         Add_Node(ProcessedLine, c_OOCFromYou)
                     End If
-                ElseIf InStr(tmpLine, filt(22)) Then
+                ElseIf InStr(tmpLine, filt(_OOC)) Then
                     If TextSettingsDialog.ckOOC.Checked = True Then
                         ProcessedLine = Process_Line(tmpLine)
                         Add_Node(ProcessedLine, c_OOC)
                     End If
-                ElseIf (InStr(tmpLine, filt(35)) Or InStr(tmpLine, filt(_Broker2)) Or InStr(tmpLine, filt(_Broker3)) Or InStr(tmpLine, filt(_Broker4))) Then
+                ElseIf (InStr(tmpLine, filt(_Broker1)) Or InStr(tmpLine, filt(_Broker2)) Or InStr(tmpLine, filt(_Broker3)) Or InStr(tmpLine, filt(_Broker4))) Then
                     If TextSettingsDialog.ckBroker.Checked = True Then
                         ProcessedLine = Process_Line(tmpLine)
                         Add_Node(ProcessedLine, c_Broker)
                     End If
-                ElseIf InStr(tmpLine, filt(26)) + InStr(tmpLine, filt(27)) + InStr(tmpLine, filt(28)) + InStr(tmpLine, filt(29)) + InStr(tmpLine, filt(_Loot5)) + InStr(tmpLine, filt(_Loot6)) > 0 Then
+                ElseIf InStr(tmpLine, filt(_Loot1)) + InStr(tmpLine, filt(_Loot2)) + InStr(tmpLine, filt(_Loot3)) + InStr(tmpLine, filt(_Loot4)) + InStr(tmpLine, filt(_Loot5)) + InStr(tmpLine, filt(_Loot6)) > 0 Then
                     If TextSettingsDialog.ckLoot.Checked = True Then
                         ProcessedLine = Process_Line(tmpLine)
                         Add_Node(ProcessedLine, c_Loot)
                     End If
-                ElseIf InStr(tmpLine, filt(30)) + InStr(tmpLine, filt(31)) + InStr(tmpLine, filt(32)) + InStr(tmpLine, filt(33)) + InStr(tmpLine, filt(34)) > 0 Then
+                ElseIf InStr(tmpLine, filt(_Banking1)) + InStr(tmpLine, filt(_Banking2)) + InStr(tmpLine, filt(_Banking3)) + InStr(tmpLine, filt(_Banking4)) + InStr(tmpLine, filt(_Banking5)) > 0 Then
                     If TextSettingsDialog.ckBanking.Checked = True Then
                         ProcessedLine = Process_Line(tmpLine)
                         Add_Node(ProcessedLine, c_Banking)

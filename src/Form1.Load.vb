@@ -283,22 +283,22 @@ Partial Public Class Form1
     End Sub
 
     Sub Fixup_Filters()
-        filt(13) = filt(13) + CHT3
-        filt(14) = filt(14) + CHT3
-        filt(15) = CHT1 + filt(15)
-        filt(16) = CHT1 + filt(16)
-        filt(17) = CHT1 + filt(17)
-        filt(19) = CHT1 + filt(19)
-        filt(20) = CHT1 + filt(20)
-        filt(21) = CHT1 + filt(21)
-        filt(22) = CHT1 + filt(22)
-        filt(23) = CHT1 + filt(23)
-        filt(24) = CHT1 + filt(24)
-        filt(25) = CHT1 + filt(25)
-        filt(26) = filt(26) + CHT2
-        filt(27) = filt(27) + CHT2
-        filt(28) = filt(28) + CHT2
-        filt(29) = filt(29) + CHT2
+        filt(_ChannelFromYou2) = filt(_ChannelFromYou2) + CHT3
+        filt(_ChannelFromYou3) = filt(_ChannelFromYou3) + CHT3
+        filt(_Say1) = CHT1 + filt(_Say1)
+        filt(_Say2) = CHT1 + filt(_Say2)
+        filt(_Tells) = CHT1 + filt(_Tells)
+        filt(_RaidChat) = CHT1 + filt(_RaidChat)
+        filt(_GuildChat) = CHT1 + filt(_GuildChat)
+        filt(_Officer) = CHT1 + filt(_Officer)
+        filt(_OOC) = CHT1 + filt(_OOC)
+        filt(_Shout1) = CHT1 + filt(_Shout1)
+        filt(_Shout2) = CHT1 + filt(_Shout2)
+        filt(_Channel) = CHT1 + filt(_Channel)
+        filt(_Loot1) = filt(_Loot1) + CHT2
+        filt(_Loot2) = filt(_Loot2) + CHT2
+        filt(_Loot3) = filt(_Loot3) + CHT2
+        filt(_Loot4) = filt(_Loot4) + CHT2
         filt(_Loot6) = filt(_Loot6) + CHT2
         filt(_Random2) = filt(_Random2) + CHT2 + filt(_ItemLink)
         filt(_Random8) = filt(_Random8) + CHT2 + filt(_ItemLink)

@@ -355,59 +355,59 @@ Partial Public Class Form1
                 mSection = Replace(mSection, " slot.", "")
                 mSection = Replace(mSection, " equipment", "")
                 Select Case mSection
-                    Case "Head" : Chara(iChar, 0, 1) = thisLine
-                    Case "Shoulders" : Chara(iChar, 0, 2) = thisLine
-                    Case "Chest" : Chara(iChar, 0, 3) = thisLine
-                    Case "Forearms" : Chara(iChar, 0, 4) = thisLine
-                    Case "Hands" : Chara(iChar, 0, 5) = thisLine
-                    Case "Legs" : Chara(iChar, 0, 6) = thisLine
-                    Case "Feet" : Chara(iChar, 0, 7) = thisLine
-                    Case "Food" : Chara(iChar, 0, 8) = thisLine
-                    Case "Drink" : Chara(iChar, 0, 9) = thisLine
-                    Case "Primary" : Chara(iChar, 0, 10) = thisLine
-                    Case "Secondary" : Chara(iChar, 0, 11) = thisLine
-                    Case "Ranged" : Chara(iChar, 0, 12) = thisLine
-                    Case "Ammo" : Chara(iChar, 0, 13) = thisLine
-                    Case "Waist" : Chara(iChar, 0, 14) = thisLine
+                    Case "Head" : Chara(iChar, 0, Head_) = thisLine
+                    Case "Shoulders" : Chara(iChar, 0, Shoulder_) = thisLine
+                    Case "Chest" : Chara(iChar, 0, Chest_) = thisLine
+                    Case "Forearms" : Chara(iChar, 0, Forearms_) = thisLine
+                    Case "Hands" : Chara(iChar, 0, Hands_) = thisLine
+                    Case "Legs" : Chara(iChar, 0, Legs_) = thisLine
+                    Case "Feet" : Chara(iChar, 0, Feet_) = thisLine
+                    Case "Food" : Chara(iChar, 0, Food_) = thisLine
+                    Case "Drink" : Chara(iChar, 0, Drink_) = thisLine
+                    Case "Primary" : Chara(iChar, 0, Primary_) = thisLine
+                    Case "Secondary" : Chara(iChar, 0, Secondary_) = thisLine
+                    Case "Ranged" : Chara(iChar, 0, Ranged_) = thisLine
+                    Case "Ammo" : Chara(iChar, 0, Ammo_) = thisLine
+                    Case "Waist" : Chara(iChar, 0, Waist_) = thisLine
                     ' Paired slots fill the first index, then the second. A repeat of the item
                     ' already in the first index does not overwrite it.
                     Case "Wrist"
-                        If Chara(iChar, 0, 15) = "" Then
-                            Chara(iChar, 0, 15) = thisLine
+                        If Chara(iChar, 0, Wrist1_) = "" Then
+                            Chara(iChar, 0, Wrist1_) = thisLine
                         Else
-                            If Chara(iChar, 0, 15) <> thisLine Then Chara(iChar, 0, 16) = thisLine
+                            If Chara(iChar, 0, Wrist1_) <> thisLine Then Chara(iChar, 0, Wrist2_) = thisLine
                         End If
                     Case "Finger"
-                        If Chara(iChar, 0, 17) = "" Then
-                            Chara(iChar, 0, 17) = thisLine
+                        If Chara(iChar, 0, Finger1_) = "" Then
+                            Chara(iChar, 0, Finger1_) = thisLine
                         Else
-                            If Chara(iChar, 0, 17) <> thisLine Then Chara(iChar, 0, 18) = thisLine
+                            If Chara(iChar, 0, Finger1_) <> thisLine Then Chara(iChar, 0, Finger2_) = thisLine
                         End If
                     Case "Ear"
-                        If Chara(iChar, 0, 20) = "" Then
-                            Chara(iChar, 0, 20) = thisLine
+                        If Chara(iChar, 0, Ear1_) = "" Then
+                            Chara(iChar, 0, Ear1_) = thisLine
                         Else
-                            If Chara(iChar, 0, 20) <> thisLine Then Chara(iChar, 0, 21) = thisLine
+                            If Chara(iChar, 0, Ear1_) <> thisLine Then Chara(iChar, 0, Ear2_) = thisLine
                         End If
                     Case "Charm"
-                        If Chara(iChar, 0, 22) = "" Then
-                            Chara(iChar, 0, 22) = thisLine
+                        If Chara(iChar, 0, Charm1_) = "" Then
+                            Chara(iChar, 0, Charm1_) = thisLine
                         Else
-                            If Chara(iChar, 0, 22) <> thisLine Then Chara(iChar, 0, 23) = thisLine
+                            If Chara(iChar, 0, Charm1_) <> thisLine Then Chara(iChar, 0, Charm2_) = thisLine
                         End If
-                    Case "Neck" : Chara(iChar, 0, 19) = thisLine
-                    Case "Back", "Cloak" : Chara(iChar, 0, 24) = thisLine
-                    Case "Head appearance" : Chara(iChar, 0, 25) = thisLine
-                    Case "Shoulders appearance" : Chara(iChar, 0, 26) = thisLine
-                    Case "Chest appearance" : Chara(iChar, 0, 27) = thisLine
-                    Case "Forearms appearance" : Chara(iChar, 0, 28) = thisLine
-                    Case "Hands appearance" : Chara(iChar, 0, 29) = thisLine
-                    Case "Legs appearance" : Chara(iChar, 0, 30) = thisLine
-                    Case "Feet appearance" : Chara(iChar, 0, 31) = thisLine
-                    Case "Primary appearance" : Chara(iChar, 0, 32) = thisLine
-                    Case "Secondary appearance" : Chara(iChar, 0, 33) = thisLine
-                    Case "Ranged appearance" : Chara(iChar, 0, 34) = thisLine
-                    Case "Back appearance", "Cloak appearance" : Chara(iChar, 0, 35) = thisLine
+                    Case "Neck" : Chara(iChar, 0, Neck_) = thisLine
+                    Case "Back", "Cloak" : Chara(iChar, 0, Back_) = thisLine
+                    Case "Head appearance" : Chara(iChar, 0, AppHead_) = thisLine
+                    Case "Shoulders appearance" : Chara(iChar, 0, AppShoulder_) = thisLine
+                    Case "Chest appearance" : Chara(iChar, 0, AppChest_) = thisLine
+                    Case "Forearms appearance" : Chara(iChar, 0, AppForearms_) = thisLine
+                    Case "Hands appearance" : Chara(iChar, 0, AppHands_) = thisLine
+                    Case "Legs appearance" : Chara(iChar, 0, AppLegs_) = thisLine
+                    Case "Feet appearance" : Chara(iChar, 0, AppFeet_) = thisLine
+                    Case "Primary appearance" : Chara(iChar, 0, AppPrimary_) = thisLine
+                    Case "Secondary appearance" : Chara(iChar, 0, AppSecondary_) = thisLine
+                    Case "Ranged appearance" : Chara(iChar, 0, AppRanged_) = thisLine
+                    Case "Back appearance", "Cloak appearance" : Chara(iChar, 0, AppBack_) = thisLine
                 End Select
             End If
         End If

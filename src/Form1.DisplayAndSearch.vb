@@ -28,8 +28,8 @@ Partial Public Class Form1
                     myTmpStr = sLocArr(0)
                     sLoc = sLocArr(1)
                     curNode = New TreeNode(cArr(ii) + ": " + myTmpStr)
-                    TreeView1.Nodes(iChar).Nodes(0).Nodes.Add(curNode)
-                    TreeView1.Nodes(iChar).Nodes(0).LastNode.Tag = sLoc
+                    TreeView1.Nodes(iChar).Nodes(Chara_).Nodes.Add(curNode)
+                    TreeView1.Nodes(iChar).Nodes(Chara_).LastNode.Tag = sLoc
 
                 End If
             Next
@@ -46,8 +46,8 @@ Partial Public Class Form1
                     sLoc = sLocArr(1)
 
                     curNode = New TreeNode("Slot " + CStr(ii + 1) + ": " + myTmpStr)
-                    TreeView1.Nodes(iChar).Nodes(1).Nodes(i).Nodes.Add(curNode)
-                    TreeView1.Nodes(iChar).Nodes(1).Nodes(i).LastNode.Tag = sLoc
+                    TreeView1.Nodes(iChar).Nodes(Inven_).Nodes(i).Nodes.Add(curNode)
+                    TreeView1.Nodes(iChar).Nodes(Inven_).Nodes(i).LastNode.Tag = sLoc
                     iCnt = iCnt + 1
                 End If
             Next
@@ -65,10 +65,10 @@ Partial Public Class Form1
                 ' added.
                 If bUseCount = False Then sCountDisp = ""
 
-                TreeView1.Nodes(iChar).Nodes(1).Nodes(i).Text = _
-                TreeView1.Nodes(iChar).Nodes(1).Nodes(i).Text + sCountDisp
+                TreeView1.Nodes(iChar).Nodes(Inven_).Nodes(i).Text = _
+                TreeView1.Nodes(iChar).Nodes(Inven_).Nodes(i).Text + sCountDisp
             Else
-                TreeView1.Nodes(iChar).Nodes(1).Nodes(i).Text = TreeView1.Nodes(iChar).Nodes(1).Nodes(i).Text
+                TreeView1.Nodes(iChar).Nodes(Inven_).Nodes(i).Text = TreeView1.Nodes(iChar).Nodes(Inven_).Nodes(i).Text
 
             End If
         Next
@@ -83,8 +83,8 @@ Partial Public Class Form1
                     sLoc = sLocArr(1)
 
                     curNode = New TreeNode("Slot " + CStr(ii + 1) + ": " + myTmpStr)
-                    TreeView1.Nodes(iChar).Nodes(2).Nodes(i).Nodes.Add(curNode)
-                    TreeView1.Nodes(iChar).Nodes(2).Nodes(i).LastNode.Tag = sLoc
+                    TreeView1.Nodes(iChar).Nodes(Bank_).Nodes(i).Nodes.Add(curNode)
+                    TreeView1.Nodes(iChar).Nodes(Bank_).Nodes(i).LastNode.Tag = sLoc
                     iCnt = iCnt + 1
                 End If
             Next
@@ -98,10 +98,10 @@ Partial Public Class Form1
 
                 If bUseCount = False Then sCountDisp = ""
 
-                TreeView1.Nodes(iChar).Nodes(2).Nodes(i).Text = _
-                TreeView1.Nodes(iChar).Nodes(2).Nodes(i).Text + sCountDisp
+                TreeView1.Nodes(iChar).Nodes(Bank_).Nodes(i).Text = _
+                TreeView1.Nodes(iChar).Nodes(Bank_).Nodes(i).Text + sCountDisp
             Else
-                TreeView1.Nodes(iChar).Nodes(2).Nodes(i).Text = TreeView1.Nodes(iChar).Nodes(2).Nodes(i).Text
+                TreeView1.Nodes(iChar).Nodes(Bank_).Nodes(i).Text = TreeView1.Nodes(iChar).Nodes(Bank_).Nodes(i).Text
 
             End If
         Next
@@ -116,8 +116,8 @@ Partial Public Class Form1
                     sLoc = sLocArr(1)
 
                     curNode = New TreeNode("Slot " + CStr(ii + 1) + ": " + myTmpStr)
-                    TreeView1.Nodes(iChar).Nodes(3).Nodes(i).Nodes.Add(curNode)
-                    TreeView1.Nodes(iChar).Nodes(3).Nodes(i).LastNode.Tag = sLoc
+                    TreeView1.Nodes(iChar).Nodes(SBank_).Nodes(i).Nodes.Add(curNode)
+                    TreeView1.Nodes(iChar).Nodes(SBank_).Nodes(i).LastNode.Tag = sLoc
                     iCnt = iCnt + 1
                 End If
             Next
@@ -131,10 +131,10 @@ Partial Public Class Form1
 
                 If bUseCount = False Then sCountDisp = ""
 
-                TreeView1.Nodes(iChar).Nodes(3).Nodes(i).Text = _
-                TreeView1.Nodes(iChar).Nodes(3).Nodes(i).Text + sCountDisp
+                TreeView1.Nodes(iChar).Nodes(SBank_).Nodes(i).Text = _
+                TreeView1.Nodes(iChar).Nodes(SBank_).Nodes(i).Text + sCountDisp
             Else
-                TreeView1.Nodes(iChar).Nodes(3).Nodes(i).Text = TreeView1.Nodes(iChar).Nodes(3).Nodes(i).Text
+                TreeView1.Nodes(iChar).Nodes(SBank_).Nodes(i).Text = TreeView1.Nodes(iChar).Nodes(SBank_).Nodes(i).Text
 
             End If
         Next
@@ -149,8 +149,8 @@ Partial Public Class Form1
                     sLoc = sLocArr(1)
 
                     curNode = New TreeNode("Slot " + CStr(ii + 1) + ": " + myTmpStr)
-                    TreeView1.Nodes(iChar).Nodes(4).Nodes(i).Nodes.Add(curNode)
-                    TreeView1.Nodes(iChar).Nodes(4).Nodes(i).LastNode.Tag = sLoc
+                    TreeView1.Nodes(iChar).Nodes(Vault_).Nodes(i).Nodes.Add(curNode)
+                    TreeView1.Nodes(iChar).Nodes(Vault_).Nodes(i).LastNode.Tag = sLoc
                     iCnt = iCnt + 1
                 End If
             Next
@@ -164,10 +164,10 @@ Partial Public Class Form1
 
                 If bUseCount = False Then sCountDisp = ""
 
-                TreeView1.Nodes(iChar).Nodes(4).Nodes(i).Text = _
-                TreeView1.Nodes(iChar).Nodes(4).Nodes(i).Text + sCountDisp
+                TreeView1.Nodes(iChar).Nodes(Vault_).Nodes(i).Text = _
+                TreeView1.Nodes(iChar).Nodes(Vault_).Nodes(i).Text + sCountDisp
             Else
-                TreeView1.Nodes(iChar).Nodes(4).Nodes(i).Text = TreeView1.Nodes(iChar).Nodes(4).Nodes(i).Text
+                TreeView1.Nodes(iChar).Nodes(Vault_).Nodes(i).Text = TreeView1.Nodes(iChar).Nodes(Vault_).Nodes(i).Text
 
             End If
         Next
@@ -315,23 +315,23 @@ Partial Public Class Form1
                     mySection = ""
                     myChar = ""
                 Case "Show0000"
-                    TreeView1.SelectedNode = TreeView1.Nodes(iTreeView).Nodes(0)
+                    TreeView1.SelectedNode = TreeView1.Nodes(iTreeView).Nodes(Chara_)
                     mySection = "0"
                     myChar = ""
                 Case "pic_Persona"
-                    TreeView1.SelectedNode = TreeView1.Nodes(iTreeView).Nodes(1)
+                    TreeView1.SelectedNode = TreeView1.Nodes(iTreeView).Nodes(Inven_)
                     mySection = "1"
                     myChar = ""
                 Case "BankLabel"
-                    TreeView1.SelectedNode = TreeView1.Nodes(iTreeView).Nodes(2)
+                    TreeView1.SelectedNode = TreeView1.Nodes(iTreeView).Nodes(Bank_)
                     mySection = "2"
                     myChar = ""
                 Case "SBankLabel"
-                    TreeView1.SelectedNode = TreeView1.Nodes(iTreeView).Nodes(3)
+                    TreeView1.SelectedNode = TreeView1.Nodes(iTreeView).Nodes(SBank_)
                     mySection = "3"
                     myChar = ""
                 Case "VaultLabel"
-                    TreeView1.SelectedNode = TreeView1.Nodes(iTreeView).Nodes(4)
+                    TreeView1.SelectedNode = TreeView1.Nodes(iTreeView).Nodes(Vault_)
                     mySection = "4"
                     myChar = ""
             End Select

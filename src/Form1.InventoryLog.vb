@@ -329,13 +329,13 @@ Partial Public Class Form1
                 ' bank, 4 house vault.
                 Select Case slotSection
                     Case "inventory"
-                        Q = 1
+                        Q = Inven_
                     Case "bank"
-                        Q = 2
+                        Q = Bank_
                     Case "shared bank"
-                        Q = 3
+                        Q = SBank_
                     Case "house vault"
-                        Q = 4
+                        Q = Vault_
                 End Select
 
                 Dim sTree As String = ""

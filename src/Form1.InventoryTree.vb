@@ -459,9 +459,9 @@ Partial Public Class Form1
 
         For slotN = 1 To 6
             myNode = New TreeNode("Bag " + slotN.ToString)
-            TreeView1.Nodes(iChar).Nodes(1).Nodes.Add(myNode)
+            TreeView1.Nodes(iChar).Nodes(Inven_).Nodes.Add(myNode)
             ' The tag is "name|container|Bag N", which TreeView_NodeClick splits on "|".
-            TreeView1.Nodes(iChar).Nodes(1).LastNode.Tag = (Chara(iChar, 0, 0) & "|Inventory|Bag " + slotN.ToString)
+            TreeView1.Nodes(iChar).Nodes(Inven_).LastNode.Tag = (Chara(iChar, 0, 0) & "|Inventory|Bag " + slotN.ToString)
         Next
         ' Array.Clear treats the 3-D array as flat in row-major order: it empties the first 4095
         ' cells whatever iChar is, and it throws if Inven holds fewer cells.
@@ -471,8 +471,8 @@ Partial Public Class Form1
         TreeView1.Nodes(iChar).LastNode.Tag = Chara(iChar, 0, 0) & "|Bank"
         For slotN = 1 To 12
             myNode = New TreeNode("Bag " + slotN.ToString)
-            TreeView1.Nodes(iChar).Nodes(2).Nodes.Add(myNode)
-            TreeView1.Nodes(iChar).Nodes(2).LastNode.Tag = (Chara(iChar, 0, 0) & "|Bank|Bag " + slotN.ToString)
+            TreeView1.Nodes(iChar).Nodes(Bank_).Nodes.Add(myNode)
+            TreeView1.Nodes(iChar).Nodes(Bank_).LastNode.Tag = (Chara(iChar, 0, 0) & "|Bank|Bag " + slotN.ToString)
         Next
         Array.Clear(Bank, 0, 7605)
 
@@ -480,8 +480,8 @@ Partial Public Class Form1
         TreeView1.Nodes(iChar).LastNode.Tag = Chara(iChar, 0, 0) & "|Shared Bank"
         For slotN = 1 To 8
             myNode = New TreeNode("Bag " + slotN.ToString)
-            TreeView1.Nodes(iChar).Nodes(3).Nodes.Add(myNode)
-            TreeView1.Nodes(iChar).Nodes(3).LastNode.Tag = (Chara(iChar, 0, 0) & "|Shared Bank|Bag " + slotN.ToString)
+            TreeView1.Nodes(iChar).Nodes(SBank_).Nodes.Add(myNode)
+            TreeView1.Nodes(iChar).Nodes(SBank_).LastNode.Tag = (Chara(iChar, 0, 0) & "|Shared Bank|Bag " + slotN.ToString)
         Next
         Array.Clear(SBank, 0, 5265)
 
@@ -489,8 +489,8 @@ Partial Public Class Form1
         TreeView1.Nodes(iChar).LastNode.Tag = Chara(iChar, 0, 0) & "|Vault"
         For slotN = 1 To 6
             myNode = New TreeNode("Bag " + slotN.ToString)
-            TreeView1.Nodes(iChar).Nodes(4).Nodes.Add(myNode)
-            TreeView1.Nodes(iChar).Nodes(4).LastNode.Tag = (Chara(iChar, 0, 0) & "|Vault|Bag " + slotN.ToString)
+            TreeView1.Nodes(iChar).Nodes(Vault_).Nodes.Add(myNode)
+            TreeView1.Nodes(iChar).Nodes(Vault_).LastNode.Tag = (Chara(iChar, 0, 0) & "|Vault|Bag " + slotN.ToString)
         Next
         Array.Clear(Vault, 0, 4095)
 

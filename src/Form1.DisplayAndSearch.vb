@@ -75,7 +75,7 @@ Partial Public Class Form1
 
         For i = 0 To 11
             iCnt = 0
-            For ii = 0 To _Collect4
+            For ii = 0 To UBound(Bank, 3) - 1
                 myTmpStr = Bank(iChar, i, ii)
                 If myTmpStr <> "" Then
                     Dim sLocArr() As String = Split(Bank(iChar, i, ii) + "||", "||")
@@ -108,7 +108,7 @@ Partial Public Class Form1
 
         For i = 0 To 7
             iCnt = 0
-            For ii = 0 To _Collect4
+            For ii = 0 To UBound(SBank, 3) - 1
                 myTmpStr = SBank(iChar, i, ii)
                 If myTmpStr <> "" Then
                     Dim sLocArr() As String = Split(SBank(iChar, i, ii) + "||", "||")
@@ -141,7 +141,7 @@ Partial Public Class Form1
 
         For i = 0 To 5
             iCnt = 0
-            For ii = 0 To _Collect4
+            For ii = 0 To UBound(Vault, 3) - 1
                 myTmpStr = Vault(iChar, i, ii)
                 If myTmpStr <> "" Then
                     Dim sLocArr() As String = Split(Vault(iChar, i, ii) + "||", "||")

@@ -442,8 +442,8 @@ Partial Public Class Form1
         AddHandler TreeView1.AfterCollapse, AddressOf TreeView1_AfterCollapse
         AddHandler TreeView1.AfterExpand, AddressOf TreeView1_AfterExpand
 
-        ' Resets cells 1 to _Random1 (64) and keeps the name in cell 0.
-        For i = 1 To _Random1
+        ' Resets cells 1 to 64 and keeps the name in cell 0.
+        For i = 1 To UBound(Chara, 3)
             Chara(iChar, 0, i) = "" 'reset all it
         Next
 

@@ -271,28 +271,26 @@ Partial Public Class Form1
 
         Dim iTreeView As Integer = Find_CurChar()
         If iTreeView >= 0 Then
-            Dim myChar As Integer, myBag As Integer
+            Dim myBag As Integer, mySection As Integer
             Dim mySndr As String
             mySndr = sender.Name
             mySndr = Replace(mySndr, "Show", "")
-            ' Sender names are "Show" plus two section digits plus two container digits. Show0203
-            ' gives myBag 2 (bank) and myChar 3, its fourth container. myChar is a container
-            ' index.
-            myBag = Val(Microsoft.VisualBasic.Left(mySndr, 2))
-            myChar = Val(Microsoft.VisualBasic.Right(mySndr, 2))
-            TreeView1.SelectedNode = TreeView1.Nodes(iTreeView).Nodes(myBag)
+            ' Sender names are "Show" plus two section digits plus two bag digits. Show0203 gives
+            ' mySection 2 (bank) and myBag 3, its fourth bag. myBag is a bag index.
+            mySection = Val(Microsoft.VisualBasic.Left(mySndr, 2))
+            myBag = Val(Microsoft.VisualBasic.Right(mySndr, 2))
+            TreeView1.SelectedNode = TreeView1.Nodes(iTreeView).Nodes(mySection)
             TreeView1.Focus()
-            Move_Marker(CStr(myBag), "")
-            ' The marker is given the container as a 1-based number, so container 3 is passed as
-            ' "4".
-            Move_Marker(CStr(myBag), CStr(myChar + 1))
-            ' Handles pending window messages before the selection moves down to the container.
+            Move_Marker(CStr(mySection), "")
+            ' The marker is given the bag as a 1-based number, so bag 3 is passed as "4".
+            Move_Marker(CStr(mySection), CStr(myBag + 1))
+            ' Handles pending window messages before the selection moves down to the bag.
             My.Application.DoEvents()
             ' Show0000 selects the equipment node itself; every other button goes one level deeper
-            ' to its container.
-            If myBag = 0 And myChar = 0 Then
+            ' to its bag.
+            If mySection = 0 And myBag = 0 Then
             Else
-                TreeView1.SelectedNode = TreeView1.Nodes(iTreeView).Nodes(myBag).Nodes(myChar)
+                TreeView1.SelectedNode = TreeView1.Nodes(iTreeView).Nodes(mySection).Nodes(myBag)
             End If
             ' Toggle expands a closed node and collapses an open one, so a second click closes it.
             TreeView1.SelectedNode.Toggle()
@@ -304,39 +302,39 @@ Partial Public Class Form1
    BankLabel.Click, SBankLabel.Click, VaultLabel.Click, CharLabel.Click, pic_Persona.Click
 
         Dim iTreeView As Integer = Find_CurChar()
-        Dim mySection As String, myChar As String
+        Dim mySection As String, myBag As String
         mySection = ""
-        myChar = ""
+        myBag = ""
 
         If iTreeView >= 0 Then
             Select Case sender.Name
                 Case "CharLabel", "avatar_char", "avatar_svr", "PaperDoll"
                     TreeView1.SelectedNode = TreeView1.Nodes(iTreeView)
                     mySection = ""
-                    myChar = ""
+                    myBag = ""
                 Case "Show0000"
                     TreeView1.SelectedNode = TreeView1.Nodes(iTreeView).Nodes(Chara_)
                     mySection = "0"
-                    myChar = ""
+                    myBag = ""
                 Case "pic_Persona"
                     TreeView1.SelectedNode = TreeView1.Nodes(iTreeView).Nodes(Inven_)
                     mySection = "1"
-                    myChar = ""
+                    myBag = ""
                 Case "BankLabel"
                     TreeView1.SelectedNode = TreeView1.Nodes(iTreeView).Nodes(Bank_)
                     mySection = "2"
-                    myChar = ""
+                    myBag = ""
                 Case "SBankLabel"
                     TreeView1.SelectedNode = TreeView1.Nodes(iTreeView).Nodes(SBank_)
                     mySection = "3"
-                    myChar = ""
+                    myBag = ""
                 Case "VaultLabel"
                     TreeView1.SelectedNode = TreeView1.Nodes(iTreeView).Nodes(Vault_)
                     mySection = "4"
-                    myChar = ""
+                    myBag = ""
             End Select
             Move_Marker(mySection, "")
-            Move_Marker(mySection, myChar)
+            Move_Marker(mySection, myBag)
             TreeView1.SelectedNode.Toggle()
             TreeView1.Focus()
             ' Marker is hidden after the section is selected.

@@ -237,7 +237,7 @@ Partial Public Class Form1
 
         Dim mSection As String = ""
         Dim slotSection As String = ""
-        Dim zero As String = ""
+        Dim bagNumber As String = ""
         Dim x As Integer = 0
         Dim y As Integer = 0
         Dim N As Integer = 0
@@ -312,18 +312,18 @@ Partial Public Class Form1
 
                 slotSection = Strings.Left(aMsection(0), InStrRev(aMsection(0), " ") - 1)
                 x = aMsection(1)
-                zero = mSection
+                bagNumber = mSection
                 ' Vault and shared-bank phrases are removed before "bank slot" because "bank slot"
                 ' is a substring of "shared bank slot". The other order would leave "shared 2",
                 ' and Val would read it as 0.
-                zero = Replace(zero, vaultSlot, "")
-                zero = Replace(zero, sbankSlot, "")
-                zero = Replace(zero, bankSlot, "")
-                zero = Replace(zero, inventory, "")
-                zero = Replace(zero, ".", "")
+                bagNumber = Replace(bagNumber, vaultSlot, "")
+                bagNumber = Replace(bagNumber, sbankSlot, "")
+                bagNumber = Replace(bagNumber, bankSlot, "")
+                bagNumber = Replace(bagNumber, inventory, "")
+                bagNumber = Replace(bagNumber, ".", "")
                 ' For "bank slot 2." the stripped text is "2", so N = 1 and node 1 is renamed "Bag
                 ' 2".
-                N = Val(Trim(zero)) - 1
+                N = Val(Trim(bagNumber)) - 1
 
                 ' Q picks the child node under the character node: 1 inventory, 2 bank, 3 shared
                 ' bank, 4 house vault.

@@ -52,7 +52,7 @@ Public Class LogLanguageDialog
     ''' <summary>
     ''' Any edit, including those made by EnglishButton_Click, marks the dialog as changed.
     ''' </summary>
-    Private Sub LogStrings_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Logging1.TextChanged, Logging2.TextChanged, Found1.TextChanged, Found2.TextChanged
+    Private Sub LogStrings_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Logging1.TextChanged, Logging2.TextChanged, Found1.TextChanged, Found2.TextChanged
         Cancel_Button.Text = "Cancel"
     End Sub
 

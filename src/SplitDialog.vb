@@ -313,7 +313,7 @@ Public Class SplitDialog
 
 #End Region
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ViewExplorer.Click
+    Private Sub ViewExplorer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ViewExplorer.Click
         Dim QUOTE As String = Chr(34)
         Dim startPath As String = ""
 

@@ -42,7 +42,7 @@ Partial Public Class TextSettingsDialog
     ''' This handles Click, not CheckedChanged, so it runs only on user clicks. ckFromYou_Click sets
     ''' these boxes in code, which raises no Click, so the two handlers never call each other.
     ''' </summary>
-    Private Sub CheckFromYou_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ckSayFromYou.Click, ckTellsFromYou.Click, ckGroupChatFromYou.Click, ckChannelFromYou.Click, _
+    Private Sub CheckFromYou_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ckSayFromYou.Click, ckTellsFromYou.Click, ckGroupChatFromYou.Click, ckChannelFromYou.Click, _
                                                                                                         ckRaidChatFromYou.Click, ckGuildChatFromYou.Click, ckOOCFromYou.Click, ckOfficerFromYou.Click, ckShoutFromYou.Click
         Dim vAllChecked As Boolean = ckSayFromYou.Checked And ckTellsFromYou.Checked And ckGroupChatFromYou.Checked And ckGuildChatFromYou.Checked And _
                                 ckRaidChatFromYou.Checked And ckOfficerFromYou.Checked And ckOOCFromYou.Checked _
@@ -53,7 +53,7 @@ Partial Public Class TextSettingsDialog
         Save_TextSettings()
     End Sub
 
-    Private Sub CheckFromOthers_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ckSay.Click, ckTells.Click, ckGroupChat.Click, ckChannel.Click, _
+    Private Sub CheckFromOthers_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ckSay.Click, ckTells.Click, ckGroupChat.Click, ckChannel.Click, _
                                                                                                             ckRaidChat.Click, ckGuildChat.Click, ckOOC.Click, ckOfficer.Click, ckShout.Click
         Dim vAllChecked As Boolean = ckSay.Checked And ckTells.Checked And ckGroupChat.Checked And ckGuildChat.Checked And _
                             ckRaidChat.Checked And ckOfficer.Checked And ckOOC.Checked _
@@ -66,7 +66,7 @@ Partial Public Class TextSettingsDialog
     ''' This covers the fourteen non-chat kinds. The keyword boxes ckKey0 to ckKey3 take no part in
     ''' the state of ckFromAll.
     ''' </summary>
-    Private Sub CheckFromAll_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ckRandom.Click, ckLogin.Click, ckLoot.Click, ckBanking.Click, ckCollect.Click, _
+    Private Sub CheckFromAll_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ckRandom.Click, ckLogin.Click, ckLoot.Click, ckBanking.Click, ckCollect.Click, _
                                                                                                 ckSkillup.Click, ckBroker.Click, ckVendor.Click, ckXP.Click, ckDisco.Click, _
                                                                                                 ckAchieve.Click, ckHarvest.Click, ckDeath.Click, ckZoning.Click
         Dim vAllChecked As Boolean = ckLoot.Checked And ckBanking.Checked And ckBroker.Checked And ckVendor.Checked And ckXP.Checked And _
@@ -261,7 +261,7 @@ Partial Public Class TextSettingsDialog
     ''' Any non-empty text, spaces included, ticks the matching keyword box, and clearing the text
     ''' unticks it, so a box stays ticked only while its word has text.
     ''' </summary>
-    Private Sub KeyWord3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckKeyWord1.TextChanged, ckKeyWord2.TextChanged, ckKeyWord3.TextChanged, _
+    Private Sub KeyWord_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckKeyWord1.TextChanged, ckKeyWord2.TextChanged, ckKeyWord3.TextChanged, _
                                                                                                      ckKeyWord0.TextChanged
         If sender.text <> "" Then
             Select Case sender.Name
@@ -308,7 +308,7 @@ Partial Public Class TextSettingsDialog
 
     Private Sub ckFromYou_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ckFromYou.Click
         ' Setting Checked in code raises CheckedChanged but not Click, so
-        ' CheckFromYou_CheckedChanged does not run for these nine boxes.
+        ' CheckFromYou_Click does not run for these nine boxes.
         Dim vChk As Boolean = sender.Checked
         ckSayFromYou.Checked = vChk
         ckTellsFromYou.Checked = vChk

@@ -17,7 +17,6 @@ Partial Public Class Form1
             TextSearchStatus.Text = "Select a log from the Settings window -->"
             Exit Sub
         End If
-        Dim tmpFile As String = ""
         Dim tmpLine As String = ""
         Dim IsSelected As Boolean
         Dim DateStart As Long = 0
@@ -26,24 +25,18 @@ Partial Public Class Form1
         Dim LastLine As String = ""
         Dim ProcessedLine As String = ""
         Dim LineText As String = ""
-        Dim CurrentDate As String = ""
-        Dim IntDate As Integer = 0
-        Dim CurrentLine As Integer = 0
         Dim CurrentNode As Long = 0
         Dim ElapsedText As String
 
-        Dim sSearchText, sRegexPattern As String
+        Dim sRegexPattern As String
 
-        sSearchText = ""
         ' Only tells whether a line starts with "(digits)". The number itself is cut out later
         ' with Mid and InStr, which depends on this match guaranteeing that "(" is the first
         ' character.
         sRegexPattern = "^\(\d*\)(.*)"
         Dim CurrentRegex As New Regex(sRegexPattern)
-        ' This first match against an empty string is replaced for every line before it is read.
-        Dim CurrentMatches As MatchCollection = CurrentRegex.Matches(sSearchText)
+        Dim CurrentMatches As MatchCollection
         Dim intDate1 As Long = 0
-        Dim CurrentDate1 As Long = 0
 
         ' Colours are copied from the settings buttons at the start of each parse, so colour
         ' changes take effect on the next parse, not on nodes already shown.
@@ -124,10 +117,8 @@ Partial Public Class Form1
         Dim SourceFile As New System.IO.FileStream(fileName, FileMode.Open,
                                                    FileAccess.Read, FileShare.ReadWrite)
         Dim TextReader As New System.IO.StreamReader(SourceFile)
-        Dim BlankLines As Boolean = False
         Dim LineCount As Long = Val(TextSettingsDialog.TotalLineCount.Text)
         Dim strLineCount As String = FormatNumber(LineCount, 0, , , TriState.True)
-        tmpFile = ""
         While TextReader.Peek <> -1
             ' Messages are pumped every 1000 progress steps and on each of the last 1000. This
             ' keeps the window responsive and is the only point where an Esc press can set the
@@ -165,7 +156,6 @@ Partial Public Class Form1
             ' is not tried against any later category. Reordering the branches therefore changes
             ' which lines appear.
             If IsSelected = True Then
-                BlankLines = False
                 ' Show-all bypasses every category and keyword and uses a single colour.
                 If TextSettingsDialog.AllLines.Checked Then 'show all checkbox
                     ProcessedLine = Process_Line(tmpLine)

@@ -2,12 +2,11 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     Private Sub Display_Results(ByVal iChar As Integer)
-        Dim iCnt As Integer, cArr() As String, iSlot As Integer, Collect As Integer
-        Dim curSection As String, myTmpStr As String
+        Dim iCnt As Integer, cArr() As String
+        Dim myTmpStr As String
         Dim bUseCount As Boolean, sCountDisp As String, sLoc As String
-        Dim i As Integer, ii As Integer, iii As Integer
-        Dim curNode As TreeNode, bagNode As TreeNode, invNode As TreeNode
-        Dim bnkNode As TreeNode, sbnkNode As TreeNode, vltNode As TreeNode
+        Dim i As Integer, ii As Integer
+        Dim curNode As TreeNode
 
         myTmpStr = ""
         sLoc = ""
@@ -67,9 +66,6 @@ Partial Public Class Form1
 
                 TreeView1.Nodes(iChar).Nodes(Inven_).Nodes(i).Text = _
                 TreeView1.Nodes(iChar).Nodes(Inven_).Nodes(i).Text + sCountDisp
-            Else
-                TreeView1.Nodes(iChar).Nodes(Inven_).Nodes(i).Text = TreeView1.Nodes(iChar).Nodes(Inven_).Nodes(i).Text
-
             End If
         Next
 
@@ -100,9 +96,6 @@ Partial Public Class Form1
 
                 TreeView1.Nodes(iChar).Nodes(Bank_).Nodes(i).Text = _
                 TreeView1.Nodes(iChar).Nodes(Bank_).Nodes(i).Text + sCountDisp
-            Else
-                TreeView1.Nodes(iChar).Nodes(Bank_).Nodes(i).Text = TreeView1.Nodes(iChar).Nodes(Bank_).Nodes(i).Text
-
             End If
         Next
 
@@ -133,9 +126,6 @@ Partial Public Class Form1
 
                 TreeView1.Nodes(iChar).Nodes(SBank_).Nodes(i).Text = _
                 TreeView1.Nodes(iChar).Nodes(SBank_).Nodes(i).Text + sCountDisp
-            Else
-                TreeView1.Nodes(iChar).Nodes(SBank_).Nodes(i).Text = TreeView1.Nodes(iChar).Nodes(SBank_).Nodes(i).Text
-
             End If
         Next
 
@@ -166,9 +156,6 @@ Partial Public Class Form1
 
                 TreeView1.Nodes(iChar).Nodes(Vault_).Nodes(i).Text = _
                 TreeView1.Nodes(iChar).Nodes(Vault_).Nodes(i).Text + sCountDisp
-            Else
-                TreeView1.Nodes(iChar).Nodes(Vault_).Nodes(i).Text = TreeView1.Nodes(iChar).Nodes(Vault_).Nodes(i).Text
-
             End If
         Next
         ' The new nodes are added collapsed, so the label offers expansion.
@@ -200,11 +187,7 @@ Partial Public Class Form1
         ExpandLabel.Text = "+ Expand All"
         For iCtrl = 0 To TreeView1.Nodes.Count - 1
             ' The label switches to collapse when any root node is expanded.
-            If TreeView1.Nodes(iCtrl).IsExpanded = True Or _
-            TreeView1.Nodes(iCtrl).IsExpanded = True Or _
-            TreeView1.Nodes(iCtrl).IsExpanded = True _
-            Or TreeView1.Nodes(iCtrl).IsExpanded = True _
-            Or TreeView1.Nodes(iCtrl).IsExpanded = True Then
+            If TreeView1.Nodes(iCtrl).IsExpanded = True Then
                 ExpandLabel.Text = "- Collapse All"
             End If
         Next
@@ -357,7 +340,7 @@ Partial Public Class Form1
         ' An empty box does nothing, leaving any earlier highlights in place.
         If SearchText.Text = "" Then Exit Sub
 
-        Dim myTree, myPlural As String, myNode As TreeNode
+        Dim myPlural As String, myNode As TreeNode
 
         SearchStatus.Text = ""
         ' matchCount is shared with the text search, so each search resets it before counting.
@@ -394,7 +377,7 @@ Partial Public Class Form1
 
         Dim myPlural As String
         Dim myNode As TreeNode
-        Dim tmpStr As String, sTmpStr As String
+        Dim tmpStr As String
 
         TextSearchStatus.Text = ""
         matchCount = 0
@@ -572,8 +555,7 @@ Partial Public Class Form1
                     ' leaves that row at the top. A match at 20 brings row 15 to the top and shows
                     ' the match five rows down.
                     TreeView2.Nodes(TreeView2.Nodes.Count - 1).EnsureVisible()
-                    Dim curTmpNode As TreeNode = TreeView2.Nodes.Item(myNode.Index)
-                    TreeView2.SelectedNode = curTmpNode
+                    TreeView2.SelectedNode = myNode
                     If curHiNode > 5 Then TreeView2.Nodes.Item(myNode.index - 5).EnsureVisible()
                     TreeView2.EndUpdate()
                     Exit Sub
@@ -589,19 +571,15 @@ Partial Public Class Form1
     Private Sub Prev_Match()
         If TreeView2.Nodes.Count = 0 Or TextSearchText.Text = "" Then Exit Sub
         Dim myNode As TreeNode
-        Dim newNode As TreeNode
-        Dim myColor As Color
         TreeView2.BeginUpdate()
         Dim i As Integer
         For i = curHiNode - 1 To 0 Step -1
             myNode = TreeView2.Nodes(i)
-            ' myColor is never assigned, so this compares against an empty color, the same value
-            ' Nothing sets on unmatched rows.
-            If myNode.BackColor <> myColor Then
+            ' Nothing sets an empty color on unmatched rows.
+            If myNode.BackColor <> Color.Empty Then
                 curHiNode = myNode.Index
                 TreeView2.Nodes(TreeView2.Nodes.Count - 1).EnsureVisible()
-                newNode = TreeView2.Nodes(myNode.Index)
-                TreeView2.SelectedNode = newNode
+                TreeView2.SelectedNode = myNode
                 If curHiNode > 5 Then TreeView2.Nodes(myNode.Index - 5).EnsureVisible()
                 TreeView2.EndUpdate()
                 Exit Sub

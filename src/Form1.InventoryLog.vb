@@ -132,7 +132,6 @@ Partial Public Class Form1
                 ' datestamp present.
                 If iFound > 1 Then
                     AutoLoadDialog.Text = "EQ2Inventory - Optimizing " & FileIO.FileSystem.GetName(spath)
-                    Dim solidDate As String = ""
                     Dim sLines As String = ""
                     Dim sLine As String = ""
                     Dim fs2 As New FileStream(spath, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)

@@ -6,9 +6,7 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     Private Function AddSeconds(ByVal mSecs As Long) As Date
-        Dim msg As Date
-        msg = DateAdd("s", mSecs, "1/1/1970")
-        AddSeconds = msg
+        AddSeconds = DateAdd("s", mSecs, "1/1/1970")
     End Function
 
 
@@ -404,7 +402,6 @@ Partial Public Class Form1
 
     Private Sub ClipboardLinkToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClipboardLinkToolStripMenuItem.Click
         Dim ItmStr As String = TreeView1.SelectedNode.Tag
-        Dim iName As String = TreeView1.SelectedNode.Text
         ' The clipboard is cleared first, so an empty tag leaves it empty rather than holding an
         ' older link.
         Clipboard.Clear()

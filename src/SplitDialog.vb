@@ -61,23 +61,16 @@ Public Class SplitDialog
         Dim filestream As New FileStream(SplitLogLabel.Text, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
 
         Dim sr As StreamReader
-        Dim rc As Integer
 
         sr = New System.IO.StreamReader(filestream)
 
         Dim readString As String
         Dim workFile As String
-        Dim strLine As String = ""
 
-        Dim startChar As Long = 0
-        Dim curFileSize As Long
-
-        curFileSize = Calc_SplitLineCount(lineCount)
         ' Per-part character budget: the even share of the byte length plus 300 of slack, so a
         ' part can reach past the even split to finish its last line. Example: 5,000,000 bytes in
         ' 2 parts gives 2,500,300.
         splitsize = Calc_SplitFileSize(fileSize) + 300
-        rc = 0
         cancelClicked = False
         Split_Status.Text = "Splitting file " & SplitLogLabel.Text & vbCrLf & "Press Cancel to abort" & vbCrLf
         OK_Button.Enabled = False
@@ -85,11 +78,9 @@ Public Class SplitDialog
         workFile = SplitLogLabel.Text
         readString = My.Computer.FileSystem.ReadAllText(workFile)
         Dim cnt As Integer
-        Dim splitlen As Long = 0
         entireFile = ""
 
         Dim work As String = ""
-        Dim aborted As Boolean = False
         Dim f_start As Integer = 1
         Dim curfilelength As Long = 0
         Dim curpos As Long = 0

@@ -21,15 +21,10 @@ Partial Public Class TextSettingsDialog
         ' Parsing uses the current culture, so the reordered tokens must form a date that culture
         ' reads, or a FormatException is thrown.
         dShortDate = DateTime.Parse(ls)
-        Dim dYMD As Date = DateSerial(1970, 1, 1)
-        Dim dHMS As Date
-        yy = Val(DateTime.Parse(dShortDate).Year) : mm = Val(DateTime.Parse(dShortDate).Month) : dd = Val(DateTime.Parse(dShortDate).Day)
-        dYMD = DateSerial(yy, mm, dd)
-        dHMS = TimeSerial(0, 0, 0)
+        yy = dShortDate.Year : mm = dShortDate.Month : dd = dShortDate.Day
         ' Hours, minutes and seconds come only from token 3, and any fraction of a second is
         ' dropped.
-        hh = Val(DateTime.Parse(myP(3)).Hour) : mi = Val(DateTime.Parse(myP(3)).Minute) : se = Val(DateTime.Parse(myP(3)).Second)
-        dHMS = TimeSerial(hh, mi, se)
+        hh = DateTime.Parse(myP(3)).Hour : mi = DateTime.Parse(myP(3)).Minute : se = DateTime.Parse(myP(3)).Second
         ' The date and time are joined as a string and converted back to Date in the current
         ' culture. For example, if Unix2Date(ll) is one hour before this value, the result is
         ' 3600.
@@ -224,8 +219,7 @@ Partial Public Class TextSettingsDialog
     Private Sub FontButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FontButton.Click
         FontDialog1.Font = FontSample.Font
         If FontDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-            Dim mFnt As Font = FontDialog1.Font
-            FontSample.Font = mFnt
+            FontSample.Font = FontDialog1.Font
             ' The font is saved through FontSample.Font, which Save_ColorSettings writes to
             ' TextLogFont along with all the colors.
             Save_ColorSettings()
@@ -239,7 +233,7 @@ Partial Public Class TextSettingsDialog
             dt = DateTimePicker1.Value
             ' Keeps the day and drops the time, moving the start to midnight. For example, 14:30
             ' becomes 00:00:00 on the same date.
-            dt = DateSerial(DateTime.Parse(dt).Year, DateTime.Parse(dt).Month, DateTime.Parse(dt).Day)
+            dt = DateSerial(dt.Year, dt.Month, dt.Day)
             DateTimePicker1.Value = dt
         End If
     End Sub
@@ -247,12 +241,11 @@ Partial Public Class TextSettingsDialog
     Private Sub NightButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NightButton.Click
         If AllDates.Checked = False Then
             Dim dt As Date
-            dt = DateTimePicker1.Value
             dt = DateTimePicker2.Value
             ' Moves the end to the last whole second of its day, so 08:15 becomes 23:59:59 on the
             ' same date. A value outside the picker's MinDate to MaxDate range throws
             ' ArgumentOutOfRangeException.
-            dt = DateSerial(DateTime.Parse(dt).Year, DateTime.Parse(dt).Month, DateTime.Parse(dt).Day) & " " & TimeSerial(23, 59, 59)
+            dt = DateSerial(dt.Year, dt.Month, dt.Day) & " " & TimeSerial(23, 59, 59)
             DateTimePicker2.Value = dt
         End If
     End Sub

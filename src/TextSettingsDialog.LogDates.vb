@@ -107,12 +107,6 @@ Partial Public Class TextSettingsDialog
             Exit Sub
         End If
 
-        Dim p1 As String = ""
-        Dim p2 As String = ""
-
-        Dim d1 As Long = Convert_DateStringToLong(DateTimePicker1.Value)
-        Dim d2 As Long = Convert_DateStringToLong(DateTimePicker2.Value)
-
         Form1.Clear_TextSearch()
         Form1.TextResultsOnly.Checked = False
 
@@ -242,9 +236,9 @@ Partial Public Class TextSettingsDialog
         DateTimePicker_ValueChanged(DateTimePicker2, EventArgs.Empty)
         ' Parse_DateStamp is called here for its side effect. Each call must run before
         ' curDateStamp is read, since it resets that field to the stamp of the line it was given.
-        Dim d1 As String = Parse_DateStamp(sFirst)
+        Parse_DateStamp(sFirst)
         logStartDateStamp = curDateStamp + logLongDiff
-        d1 = Parse_DateStamp(sLast)
+        Parse_DateStamp(sLast)
         logEndDateStamp = curDateStamp + logLongDiff
         If allLinesPreviously = False Then AllLines.Checked = False
 
@@ -315,21 +309,15 @@ resetProgressBar:
         ' DateSerial rolls a day count past the month's end into later months. For Timestamp 90061
         ' this gives days 1 and 01:01:01, which is 1970-01-02 01:01:01.
         Dim d As Date = DateSerial(1970, 1, days + 1) & " " & TimeSerial(hours, minutes, seconds)
-        Dim yr As Integer = Val(Date.Parse(d).Year)
-        Dim mn As Integer = Val(Date.Parse(d).Month)
-        Dim dy As Integer = Val(Date.Parse(d).Day)
-        Dim hh As Integer = Val(Date.Parse(d).Hour)
-        Dim mm As Integer = Val(Date.Parse(d).Minute)
-        Dim ss As Integer = Val(Date.Parse(d).Second)
         Return d
     End Function
     Private Function Convert_DateStringToLong(ByVal sDateTime As Date)
-        Dim year As Integer = Val(Date.Parse(sDateTime).Year)
-        Dim month As Integer = Val(Date.Parse(sDateTime).Month)
-        Dim day As Integer = Val(Date.Parse(sDateTime).Day)
-        Dim hour As Integer = Val(Date.Parse(sDateTime).Hour)
-        Dim min As Integer = Val(Date.Parse(sDateTime).Minute)
-        Dim sec As Integer = Val(Date.Parse(sDateTime).Second)
+        Dim year As Integer = sDateTime.Year
+        Dim month As Integer = sDateTime.Month
+        Dim day As Integer = sDateTime.Day
+        Dim hour As Integer = sDateTime.Hour
+        Dim min As Integer = sDateTime.Minute
+        Dim sec As Integer = sDateTime.Second
 
         Dim Unix1970 As Date = DateSerial(1970, 1, 1)
         Dim Unix1970Time As Date = TimeSerial(0, 0, 0)

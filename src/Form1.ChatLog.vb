@@ -345,11 +345,11 @@ Partial Public Class Form1
             If ChatLogProgressBar1.Value < ChatLogProgressBar1.Maximum Then
                 ChatLogProgressBar1.Value += 1
                 If ChatLogProgressBar1.Value Mod 1000 = 0 Then
-                    LineText = FormatNumber(ChatLogProgressBar1.Value, 0, , , TriState.True).ToString
+                    LineText = FormatNumber(ChatLogProgressBar1.Value, 0, , , TriState.True)
                     TextStatusBar.Text = "Press Esc to abort.  " & LineText & " lines out of " & strLineCount & " scanned."
                 End If
             ElseIf ChatLogProgressBar1.Value >= LineCount Then
-                LineText = FormatNumber(ChatLogProgressBar1.Value, 0, , , TriState.True).ToString
+                LineText = FormatNumber(ChatLogProgressBar1.Value, 0, , , TriState.True)
                 TextStatusBar.Text = "Press Esc to abort.  " & LineText & " lines out of " & strLineCount & " scanned.  Building display, please wait..."
                 My.Application.DoEvents()
             End If

@@ -129,11 +129,11 @@ Partial Public Class Form1
             NodeText = c.Text
             ' if it is the bag this item is in, pass that info on to be stored until needed
             If InStr(NodeText, ":") And Microsoft.VisualBasic.Left(NodeText, Len("Bag ")) = "Bag " Then
-                curBag = Trim((Microsoft.VisualBasic.Left(NodeText, InStr(NodeText, ":") - 1)))
+                curBag = Trim(Microsoft.VisualBasic.Left(NodeText, InStr(NodeText, ":") - 1))
             ElseIf Microsoft.VisualBasic.Left(NodeText, Len("Bag ")) = "Bag " Then
                 If InStr(NodeText, "(") Then
                     ' "Bag 2 (10)" gives "Bag 2".
-                    curBag = Trim((Microsoft.VisualBasic.Left(NodeText, InStr(NodeText, "(") - 1)))
+                    curBag = Trim(Microsoft.VisualBasic.Left(NodeText, InStr(NodeText, "(") - 1))
                 Else
                     curBag = NodeText
                 End If
@@ -142,7 +142,7 @@ Partial Public Class Form1
                 slotline = Microsoft.VisualBasic.Left(NodeText, InStr(NodeText, ": ") - 1)
                 ' Slot text must contain ": ". Example: "Slot 3: Sword" has length 13 and the
                 ' colon at 7, so Left gives "Slot 3", and Right(6) trimmed gives "Sword".
-                itemline = Trim((Microsoft.VisualBasic.Right(NodeText, Len(NodeText) - InStr(NodeText, ": "))))
+                itemline = Trim(Microsoft.VisualBasic.Right(NodeText, Len(NodeText) - InStr(NodeText, ": ")))
 
                 ' Removes the separator from the item name so it cannot add a column. Other fields
                 ' are not filtered.
@@ -183,7 +183,7 @@ Partial Public Class Form1
                     If InStr(NodeText, searchslot) Then
                         ' get item if it is in slot
                         slotline = Microsoft.VisualBasic.Left(NodeText, InStr(NodeText, ": ") - 1)
-                        itemline = Trim((Microsoft.VisualBasic.Right(NodeText, Len(NodeText) - InStr(NodeText, ": "))))
+                        itemline = Trim(Microsoft.VisualBasic.Right(NodeText, Len(NodeText) - InStr(NodeText, ": ")))
 
                         itemline = Replace(itemline, curDelim, "")
 
